@@ -1,0 +1,53 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rtbCard10O1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard10G1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard10N1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard10I1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard10B1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents lblCard10B As System.Windows.Forms.Label
+    Friend WithEvents lblRegisterCard9 As System.Windows.Forms.Label
+    Friend WithEvents lblCard9O As System.Windows.Forms.Label
+    Friend WithEvents lblCard9G As System.Windows.Forms.Label
+    Friend WithEvents lblCard9N As System.Windows.Forms.Label
+    Friend WithEvents lblCard9I As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents rtbCard9O5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard9G5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard9N5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard9I5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard9B5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard9O4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard9G4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard9N4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard9I4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard9B4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard9O3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard9G3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard9N3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard9I3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard9B3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard9O2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard9G2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard9N2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard9I2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard9B2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard9O1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard9G1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard9N1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard9I1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard9B1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents lblCard9B As System.Windows.Forms.Label
+    Friend WithEvents lblRegisterCard8 As System.Windows.Forms.Label
+    Friend WithEvents lblCard8O As System.Windows.Forms.Label
+    Friend WithEvents lblCard8G As System.Windows.Forms.Label
+    Friend WithEvents lblCard8N As System.Windows.Forms.Label
+    Friend WithEvents lblCard8I As System.Windows.Forms.Label
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents rtbCard8O5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard8G5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard8N5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard8I5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard8B5 As System.Windows.Forms.RichTextBox
+End Class

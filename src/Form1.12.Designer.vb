@@ -1,0 +1,49 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rtbCard8O4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard8G4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard8N4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard8I4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard8B4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard8O3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard8G3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard8N3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard8I3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard8B3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard8O2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard8G2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard8N2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard8I2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard8B2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard8O1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard8G1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard8N1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard8I1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard8B1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents lblCard8B As System.Windows.Forms.Label
+    Friend WithEvents lblRegisterCard7 As System.Windows.Forms.Label
+    Friend WithEvents lblCard7O As System.Windows.Forms.Label
+    Friend WithEvents lblCard7G As System.Windows.Forms.Label
+    Friend WithEvents lblCard7N As System.Windows.Forms.Label
+    Friend WithEvents lblCard7I As System.Windows.Forms.Label
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents rtbCard7O5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard7G5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard7N5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard7I5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard7B5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard7O4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard7G4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard7N4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard7I4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard7B4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard7O3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard7G3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard7N3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard7I3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard7B3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard7O2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard7G2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard7N2 As System.Windows.Forms.RichTextBox
+End Class

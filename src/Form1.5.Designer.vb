@@ -1,0 +1,56 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoadCardSetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveCurrentCardSetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AlwaysOnTopToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Show2CardsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Show6CardsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Show10CardsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutBingoCardToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClearCardsAndMaintainNumbersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClearCardsAndRegenerateNumbersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ClearToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Card2ControlToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Card3ControlToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Card4ControlToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Card5ControlToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Card6ControlToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Card7ControlToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Card8ControlToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Card9ControlToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Card10ControlToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ColourThemeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblCard1B As System.Windows.Forms.Label
+    Friend WithEvents rtbCard1B1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard1I1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard1N1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard1G1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard1O1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard1O2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard1G2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard1N2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard1I2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard1B2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard1O4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard1G4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard1N4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard1I4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard1B4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard1O3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard1G3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard1N3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard1I3 As System.Windows.Forms.RichTextBox
+End Class

@@ -1,0 +1,53 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rtbCard1B3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard1O5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard1G5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard1N5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard1I5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard1B5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents lblCard1I As System.Windows.Forms.Label
+    Friend WithEvents lblCard1N As System.Windows.Forms.Label
+    Friend WithEvents lblCard1G As System.Windows.Forms.Label
+    Friend WithEvents lblCard1O As System.Windows.Forms.Label
+    Friend WithEvents lblRegisterCard1 As System.Windows.Forms.Label
+    Friend WithEvents btnBingo As System.Windows.Forms.Button
+    Friend WithEvents btnJackpot As System.Windows.Forms.Button
+    Friend WithEvents lblRegisterCard2 As System.Windows.Forms.Label
+    Friend WithEvents lblCard2O As System.Windows.Forms.Label
+    Friend WithEvents lblCard2G As System.Windows.Forms.Label
+    Friend WithEvents lblCard2N As System.Windows.Forms.Label
+    Friend WithEvents lblCard2I As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents rtbCard2O5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard2G5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard2N5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard2I5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard2B5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard2O4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard2G4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard2N4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard2I4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard2B4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard2O3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard2G3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard2N3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard2I3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard2B3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard2O2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard2G2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard2N2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard2I2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard2B2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard2O1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard2G1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard2N1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard2I1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard2B1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents lblCard2B As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxBingoGame As System.Windows.Forms.ComboBox
+    Friend WithEvents lblBingoGame As System.Windows.Forms.Label
+    Friend WithEvents lblJackpotGame As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,49 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rtbCard3B4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard3O3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard3G3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard3N3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard3I3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard3B3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard3O2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard3G2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard3N2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard3I2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard3B2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard3O1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard3G1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard3N1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard3I1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard3B1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents lblCard3B As System.Windows.Forms.Label
+    Friend WithEvents lblRegisterCard4 As System.Windows.Forms.Label
+    Friend WithEvents lblCard4O As System.Windows.Forms.Label
+    Friend WithEvents lblCard4G As System.Windows.Forms.Label
+    Friend WithEvents lblCard4N As System.Windows.Forms.Label
+    Friend WithEvents lblCard4I As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents rtbCard4O5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard4G5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard4N5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard4I5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard4B5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard4O4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard4G4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard4N4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard4I4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard4B4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard4O3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard4G3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard4N3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard4I3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard4B3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard4O2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard4G2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard4N2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard4I2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard4B2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard4O1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard4G1 As System.Windows.Forms.RichTextBox
+End Class

@@ -1,0 +1,53 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rtbCard4N1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard4I1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard4B1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents lblCard4B As System.Windows.Forms.Label
+    Friend WithEvents lblRegisterCard5 As System.Windows.Forms.Label
+    Friend WithEvents lblCard5O As System.Windows.Forms.Label
+    Friend WithEvents lblCard5G As System.Windows.Forms.Label
+    Friend WithEvents lblCard5N As System.Windows.Forms.Label
+    Friend WithEvents lblCard5I As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents rtbCard5O5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard5G5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard5N5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard5I5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard5B5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard5O4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard5G4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard5N4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard5I4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard5B4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard5O3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard5G3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard5N3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard5I3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard5B3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard5O2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard5G2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard5N2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard5I2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard5B2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard5O1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard5G1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard5N1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard5I1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard5B1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents lblCard5B As System.Windows.Forms.Label
+    Friend WithEvents lblRegisterCard6 As System.Windows.Forms.Label
+    Friend WithEvents lblCard6O As System.Windows.Forms.Label
+    Friend WithEvents lblCard6G As System.Windows.Forms.Label
+    Friend WithEvents lblCard6N As System.Windows.Forms.Label
+    Friend WithEvents lblCard6I As System.Windows.Forms.Label
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents rtbCard6O5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard6G5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard6N5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard6I5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard6B5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard6O4 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCard6G4 As System.Windows.Forms.RichTextBox
+End Class
