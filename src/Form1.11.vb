@@ -187,6 +187,20 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
+    ''' Sends a card to the host as one line, "Card1:" and its 25 numbers row by row in B, I, N, G,
+    ''' O order, the order of the card-set file.
+    ''' </summary>
+    Private Sub getAllTextFromRichTextBox(ByVal card As String)
+        Dim cardText As String = card & ":"
+        For row As Integer = 1 To 5
+            For Each letter As String In bingoArr
+                cardText = cardText & " " & Me.Controls.Find("rtb" & card & letter & row, True)(0).Text
+            Next
+        Next
+        DapiESP(RichTextBox2.Text, cardText, 5000)
+    End Sub
+
+    ''' <summary>
     ''' Toggles card 1 between registered and unregistered, using the label text as the state.
     ''' Registering moves the card's cells from the editing handlers to the marking handlers, and
     ''' unregistering moves them back.

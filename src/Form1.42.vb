@@ -1,7 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Const WM_GETTEXT As Integer = 13
 
 #Region "7. Changing the Line Pattern"
 #Region "/3 Patterns (/4 Lines)"

@@ -6,9 +6,6 @@ Partial Public Class Form1
     ''' length and a 5000 timeout, and put the returned string in place of all of RichTextBox1's
     ''' text.
     ''' </summary>
-    Private Declare Function DapiGetText Lib "vzdapi.dll" (ByVal Buffer As String, _
-    ByVal length As Integer, _
-    ByVal Timeout As Integer) As String
 
     Private Sub ComboBoxBingoGame_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles ComboBoxBingoGame.MouseClick
         ' The length passed on the next line comes from Len(str), so the two stay in step if the
@@ -51,6 +48,23 @@ Partial Public Class Form1
             End If
         Next i
 
+    End Sub
+
+    ''' <summary>
+    ''' Puts into RichTextBox2 the speaker of the newest line that starts or announces a game. With
+    ''' none, RichTextBox2 keeps its text.
+    ''' </summary>
+    Private Sub GetHost()
+        Dim str As String = New String(vbNullChar, 32678)
+        RichTextBox1.Text = DapiGetText(str, Len(str), 5000)
+
+        For i = (RichTextBox1.Lines.Length - 1) To 0 Step -1
+            Dim line As String = RichTextBox1.Lines(i)
+            If line.Contains("*** Starting New Game ***") Or line.Contains("*** The Bingo Game is") Or line.Contains("*** The JackPot Game is") Then
+                RichTextBox2.Text = line.Split(":")(0)
+                Exit For
+            End If
+        Next i
     End Sub
 
     ''' <summary>
