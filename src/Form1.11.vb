@@ -555,4 +555,82 @@ Partial Public Class Form1
             End If
         End If
     End Sub
+
+    Private Sub lblRegisterCard9_MouseClick(sender As Object, e As MouseEventArgs) Handles lblRegisterCard9.MouseClick
+        GetHost()
+        If RichTextBox2.Text = "Host" Then
+            Exit Sub
+        Else
+            If lblRegisterCard9.Text = "Register Card 9" Then
+                lblRegisterCard9.Text = "Card Registered"
+                lblRegisterCard9.ForeColor = Color.Yellow
+                For Each cControl As Control In Me.Controls
+                    If TypeOf cControl Is RichTextBox Then
+                        If cControl.Name.Contains("rtbCard9") And cControl.Name <> "rtbCard9N3" Then
+                            RemoveHandler cControl.Click, AddressOf rtbCard1B1_Click
+                            AddHandler cControl.Click, AddressOf ChangeColor
+                            RemoveHandler cControl.DoubleClick, AddressOf DoubleClicked
+                            AddHandler cControl.DoubleClick, AddressOf TransferToLabel
+                        End If
+                    End If
+                Next
+                getAllTextFromRichTextBox("Card9")
+            Else
+                lblRegisterCard9.Text = "Register Card 9"
+                lblRegisterCard9.ForeColor = Color.White
+                For Each cControl As Control In Me.Controls
+                    If TypeOf cControl Is RichTextBox Then
+                        If cControl.Name.Contains("rtbCard9") Then
+                            RemoveHandler cControl.DoubleClick, AddressOf TransferToLabel
+                            AddHandler cControl.DoubleClick, AddressOf DoubleClicked
+                            RemoveHandler cControl.Click, AddressOf ChangeColor
+                            AddHandler cControl.Click, AddressOf rtbCard1B1_Click
+                            If cControl.BackColor = Color.Red And cControl.Name <> "rtbCard9N3" Then
+                                cControl.BackColor = Color.FromArgb(-6250336)
+                            End If
+                        End If
+                    End If
+                Next
+            End If
+        End If
+    End Sub
+
+    Private Sub lblRegisterCard10_MouseClick(sender As Object, e As MouseEventArgs) Handles lblRegisterCard10.MouseClick
+        GetHost()
+        If RichTextBox2.Text = "Host" Then
+            Exit Sub
+        Else
+            If lblRegisterCard10.Text = "Register Card 10" Then
+                lblRegisterCard10.Text = "Card Registered"
+                lblRegisterCard10.ForeColor = Color.Yellow
+                For Each cControl As Control In Me.Controls
+                    If TypeOf cControl Is RichTextBox Then
+                        If cControl.Name.Contains("rtbCard10") And cControl.Name <> "rtbCard10N3" Then
+                            RemoveHandler cControl.Click, AddressOf rtbCard1B1_Click
+                            AddHandler cControl.Click, AddressOf ChangeColor
+                            RemoveHandler cControl.DoubleClick, AddressOf DoubleClicked
+                            AddHandler cControl.DoubleClick, AddressOf TransferToLabel
+                        End If
+                    End If
+                Next
+                getAllTextFromRichTextBox("Card10")
+            Else
+                lblRegisterCard10.Text = "Register Card 10"
+                lblRegisterCard10.ForeColor = Color.White
+                For Each cControl As Control In Me.Controls
+                    If TypeOf cControl Is RichTextBox Then
+                        If cControl.Name.Contains("rtbCard10") Then
+                            RemoveHandler cControl.DoubleClick, AddressOf TransferToLabel
+                            AddHandler cControl.DoubleClick, AddressOf DoubleClicked
+                            RemoveHandler cControl.Click, AddressOf ChangeColor
+                            AddHandler cControl.Click, AddressOf rtbCard1B1_Click
+                            If cControl.BackColor = Color.Red And cControl.Name <> "rtbCard10N3" Then
+                                cControl.BackColor = Color.FromArgb(-6250336)
+                            End If
+                        End If
+                    End If
+                Next
+            End If
+        End If
+    End Sub
 End Class

@@ -439,6 +439,10 @@ exitFor:
         Form2.ShowDialog()
     End Sub
 
+    Private Sub AboutBingoCardToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutBingoCardToolStripMenuItem.Click
+        Form2.ShowDialog()
+    End Sub
+
     Private Sub SettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettingsToolStripMenuItem.Click
         Form3.ShowDialog()
     End Sub

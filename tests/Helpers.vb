@@ -39,14 +39,15 @@ Module Helpers
     End Function
 
     ''' <summary>
-    ''' Runs action and answers the message box it shows with result; returns the box's caption.
+    ''' Runs action and answers the dialog it shows (a message box unless named) with result;
+    ''' returns the dialog's caption.
     ''' </summary>
-    Function Answer(result As DialogResult, action As Action) As String
+    Function Answer(result As DialogResult, action As Action, Optional dialog As String = "MessageBoxForm") As String
         Dim caption As String = Nothing
         Dim timer As New Timer With {.Interval = 20}
         AddHandler timer.Tick, Sub()
                                    For Each open As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                       If open.GetType().Name = "MessageBoxForm" Then
+                                       If open.GetType().Name = dialog And open.Visible Then
                                            caption = open.Text
                                            open.DialogResult = result
                                        End If
