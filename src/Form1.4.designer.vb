@@ -478,6 +478,7 @@ Partial Class Form1
         Me.GroupBox_settings.Name = "GroupBox_settings"
         Me.GroupBox_settings.Size = New System.Drawing.Size(409, 136)
         Me.GroupBox_settings.TabIndex = 392
+        Me.GroupBox_settings.Visible = False
         '
         'RichTextBox1
         '
