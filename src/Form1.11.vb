@@ -237,11 +237,11 @@ Partial Public Class Form1
             Else
                 lblRegisterCard1.Text = "Register Card 1"
                 lblRegisterCard1.ForeColor = Color.White
-                ' This loop's name filter has no card 10 exclusion, so it also reaches every cell
-                ' whose name contains "rtbCard10".
+                ' "rtbCard1" is also a prefix of every card 10 name, so those cells are excluded
+                ' here as in the register branch.
                 For Each cControl As Control In Me.Controls
                     If TypeOf cControl Is RichTextBox Then
-                        If cControl.Name.Contains("rtbCard1") Then
+                        If cControl.Name.Contains("rtbCard1") And Not cControl.Name.Contains("rtbCard10") Then
                             RemoveHandler cControl.DoubleClick, AddressOf TransferToLabel
                             AddHandler cControl.DoubleClick, AddressOf DoubleClicked
                             RemoveHandler cControl.Click, AddressOf ChangeColor

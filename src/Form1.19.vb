@@ -78,6 +78,8 @@ Partial Public Class Form1
     Private Sub TwoEasyLine()
         For a As Integer = 1 To 10
             Dim counter As Integer = 0
+            ' Each card starts with an empty list, so no other card's squares are painted.
+            twoLineArr.Clear()
             If Me.Controls.Find("lblRegisterCard" & a, True)(0).Text = "Card Registered" Then
                 For Each form As Object In bingoArr
                     ' A line that is already all blue is skipped, so a line from an earlier win

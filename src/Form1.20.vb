@@ -18,6 +18,7 @@ Partial Public Class Form1
         ' name.
         Do While i <= 10
             numLine = 0
+            twoLineArr.Clear()
             ' Only cards whose label reads exactly "Card Registered" are checked. numLine was
             ' reset above, so each card is counted separately.
             If Me.Controls.Find("lblRegisterCard" & i, True)(0).Text = "Card Registered" Then

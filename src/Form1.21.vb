@@ -12,6 +12,7 @@ Partial Public Class Form1
     Private Sub TwoHardLine()
         For i As Integer = 1 To 10
             Dim counter As Integer = 0
+            twoLineArr.Clear()
 
             ' Cards whose label does not read "Card Registered" are skipped entirely.
             If Me.Controls.Find("lblRegisterCard" & i, True)(0).Text = "Card Registered" Then

@@ -11,6 +11,7 @@ Partial Public Class Form1
         Do
             ' Reset per card so one card's line count never carries into the next.
             val = 0
+            twoLineArr.Clear()
             ' Find(...)(0) throws if lblRegisterCard1 to lblRegisterCard10 or any rtbCard square
             ' is missing; only the exact text "Card Registered" selects a card.
             If Controls.Find("lblRegisterCard" & c, True)(0).Text = "Card Registered" Then

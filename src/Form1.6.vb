@@ -143,6 +143,12 @@ Partial Public Class Form1
 
 #Region "Randomize the cards"
     Private Sub PopulateRandomNumberOnCard1()
+        ' A refill starts from empty lists, so every draw below can still find an unused number.
+        strCard1B.Clear()
+        strCard1I.Clear()
+        strCard1N.Clear()
+        strCard1G.Clear()
+        strCard1O.Clear()
         ' Only direct children of the form are visited; card boxes placed inside a panel or group
         ' box would not be filled.
         For Each objControl As Control In Me.Controls

@@ -6,12 +6,18 @@ Partial Public Class Form1
     ''' This fills card 2's boxes, choosing the column by the letter in the control name. Each
     ''' strCard2 list holds the values already used, so no number repeats within a column. The
     ''' column ranges do not overlap, so none repeat across columns either. Only direct children of
-    ''' the form are visited, because Me.Controls does not look inside containers. Each Do loop ends
-    ''' only while its list still has an unused value in its 15-number range. With five boxes per
-    ''' column, a list still holding an earlier fill is full after three fills. For example, the
-    ''' fifth pick in a column with four values used succeeds on each try with chance 11 in 15.
+    ''' the form are visited, because Me.Controls does not look inside containers. The lists are
+    ''' emptied first, so each Do loop draws from its full 15-number range on every fill. For
+    ''' example, the fifth pick in a column with four values used succeeds on each try with chance
+    ''' 11 in 15.
     ''' </summary>
     Private Sub PopulateRandomNumberOnCard2()
+        ' A refill starts from empty lists, so every draw below can still find an unused number.
+        strCard2B.Clear()
+        strCard2I.Clear()
+        strCard2N.Clear()
+        strCard2G.Clear()
+        strCard2O.Clear()
         'declare variables B-I-N-G-O
         Dim intRandomNumberB As Integer
         Dim intRandomNumberI As Integer
@@ -112,6 +118,12 @@ Partial Public Class Form1
     ''' column list needs an unused value left in its 15-number range, or its Do loop never exits.
     ''' </summary>
     Private Sub PopulateRandomNumberOnCard3()
+        ' A refill starts from empty lists, so every draw below can still find an unused number.
+        strCard3B.Clear()
+        strCard3I.Clear()
+        strCard3N.Clear()
+        strCard3G.Clear()
+        strCard3O.Clear()
         'declare variables B-I-N-G-O
         Dim intRandomNumberB As Integer
         Dim intRandomNumberI As Integer
@@ -203,6 +215,12 @@ Partial Public Class Form1
     ''' are 1-15, 16-30, 31-45, 46-60 and 61-75.
     ''' </summary>
     Private Sub PopulateRandomNumberOnCard4()
+        ' A refill starts from empty lists, so every draw below can still find an unused number.
+        strCard4B.Clear()
+        strCard4I.Clear()
+        strCard4N.Clear()
+        strCard4G.Clear()
+        strCard4O.Clear()
         'declare variables B-I-N-G-O
         Dim intRandomNumberB As Integer
         Dim intRandomNumberI As Integer
@@ -294,6 +312,12 @@ Partial Public Class Form1
     ''' repeats within a column while its list holds this card's values.
     ''' </summary>
     Private Sub PopulateRandomNumberOnCard5()
+        ' A refill starts from empty lists, so every draw below can still find an unused number.
+        strCard5B.Clear()
+        strCard5I.Clear()
+        strCard5N.Clear()
+        strCard5G.Clear()
+        strCard5O.Clear()
         'declare variables B-I-N-G-O
         Dim intRandomNumberB As Integer
         Dim intRandomNumberI As Integer
@@ -384,6 +408,12 @@ Partial Public Class Form1
     ''' This is the same fill as card 2, using the strCard6 lists and the rtbCard6 boxes.
     ''' </summary>
     Private Sub PopulateRandomNumberOnCard6()
+        ' A refill starts from empty lists, so every draw below can still find an unused number.
+        strCard6B.Clear()
+        strCard6I.Clear()
+        strCard6N.Clear()
+        strCard6G.Clear()
+        strCard6O.Clear()
         'declare variables B-I-N-G-O
         Dim intRandomNumberB As Integer
         Dim intRandomNumberI As Integer
@@ -474,6 +504,12 @@ Partial Public Class Form1
     ''' This is the same fill as card 2, using the strCard7 lists and the rtbCard7 boxes.
     ''' </summary>
     Private Sub PopulateRandomNumberOnCard7()
+        ' A refill starts from empty lists, so every draw below can still find an unused number.
+        strCard7B.Clear()
+        strCard7I.Clear()
+        strCard7N.Clear()
+        strCard7G.Clear()
+        strCard7O.Clear()
         'declare variables B-I-N-G-O
         Dim intRandomNumberB As Integer
         Dim intRandomNumberI As Integer
@@ -564,6 +600,12 @@ Partial Public Class Form1
     ''' This is the same fill as card 2, using the strCard8 lists and the rtbCard8 boxes.
     ''' </summary>
     Private Sub PopulateRandomNumberOnCard8()
+        ' A refill starts from empty lists, so every draw below can still find an unused number.
+        strCard8B.Clear()
+        strCard8I.Clear()
+        strCard8N.Clear()
+        strCard8G.Clear()
+        strCard8O.Clear()
         'declare variables B-I-N-G-O
         Dim intRandomNumberB As Integer
         Dim intRandomNumberI As Integer
@@ -654,6 +696,12 @@ Partial Public Class Form1
     ''' This is the same fill as card 2, using the strCard9 lists and the rtbCard9 boxes.
     ''' </summary>
     Private Sub PopulateRandomNumberOnCard9()
+        ' A refill starts from empty lists, so every draw below can still find an unused number.
+        strCard9B.Clear()
+        strCard9I.Clear()
+        strCard9N.Clear()
+        strCard9G.Clear()
+        strCard9O.Clear()
         'declare variables B-I-N-G-O
         Dim intRandomNumberB As Integer
         Dim intRandomNumberI As Integer
@@ -745,6 +793,12 @@ Partial Public Class Form1
     ''' ranges are 1-15, 16-30, 31-45, 46-60 and 61-75.
     ''' </summary>
     Private Sub PopulateRandomNumberOnCard10()
+        ' A refill starts from empty lists, so every draw below can still find an unused number.
+        strCard10B.Clear()
+        strCard10I.Clear()
+        strCard10N.Clear()
+        strCard10G.Clear()
+        strCard10O.Clear()
         'declare variables B-I-N-G-O
         Dim intRandomNumberB As Integer
         Dim intRandomNumberI As Integer

@@ -76,7 +76,7 @@ Partial Public Class Form1
                 If Controls.Find("rtbCard" & n & "G1", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "G2", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "G3", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "G4", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "G5", True)(0).BackColor = Color.DodgerBlue Then
                     'one row
                 ElseIf (Controls.Find("rtbCard" & n & "G1", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "G1", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "G2", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "G2", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "G3", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "G3", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "G4", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "G4", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "G5", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "G5", True)(0).BackColor = Color.DodgerBlue) Then
-                    If count >= 2 Then
+                    If count <= 2 Then
                         count = 2
                     Else
                         count = 1

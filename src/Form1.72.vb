@@ -81,7 +81,7 @@ Partial Public Class Form1
                 If Controls.Find("rtbCard" + CStr(regcount) + "G1", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "G2", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "G3", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "G4", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "G5", True)(0).BackColor = Color.DodgerBlue Then
                     ' do nothing
                 ElseIf (Controls.Find("rtbCard" + CStr(regcount) + "G1", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "G1", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "G2", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "G2", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "G3", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "G3", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "G4", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "G4", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "G5", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "G5", True)(0).BackColor = Color.DodgerBlue) Then
-                    If bsidecheck >= 2 Then
+                    If bsidecheck <= 2 Then
                         bsidecheck = 2
                     Else
                         bsidecheck = 1

@@ -196,7 +196,7 @@ Partial Public Class Form1
                 ' TransferToLabel and ChangeColor are swapped for DoubleClicked and
                 ' rtbCard1B1_Click.
                 For Each c As Control In Me.Controls
-                    If TypeOf c Is RichTextBox AndAlso c.Name.Contains("rtbCard" + cardNum.ToString()) Then
+                    If TypeOf c Is RichTextBox AndAlso c.Name.Contains("rtbCard" + cardNum.ToString()) AndAlso Not (cardNum = 1 AndAlso c.Name.Contains("rtbCard10")) Then
                         ' RemoveHandler on a handler that is not attached does nothing, but
                         ' AddHandler always adds. Running this twice on the same cell would attach
                         ' each handler twice; the "Card Registered" check keeps that from
@@ -264,7 +264,7 @@ Partial Public Class Form1
                 innerArr.Clear()
                 outsideArr.Clear()
                 For Each c As Control In Me.Controls
-                    If TypeOf c Is RichTextBox AndAlso c.Name.Contains("rtbCard" + cardNum.ToString()) Then
+                    If TypeOf c Is RichTextBox AndAlso c.Name.Contains("rtbCard" + cardNum.ToString()) AndAlso Not (cardNum = 1 AndAlso c.Name.Contains("rtbCard10")) Then
                         RemoveHandler c.DoubleClick, AddressOf TransferToLabel
                         AddHandler c.DoubleClick, AddressOf DoubleClicked
                         RemoveHandler c.Click, AddressOf ChangeColor
@@ -359,7 +359,7 @@ Partial Public Class Form1
                 innerArr.Clear()
                 outsideArr.Clear()
                 For Each c As Control In Me.Controls
-                    If TypeOf c Is RichTextBox AndAlso c.Name.Contains("rtbCard" + cardNum.ToString()) Then
+                    If TypeOf c Is RichTextBox AndAlso c.Name.Contains("rtbCard" + cardNum.ToString()) AndAlso Not (cardNum = 1 AndAlso c.Name.Contains("rtbCard10")) Then
                         RemoveHandler c.DoubleClick, AddressOf TransferToLabel
                         AddHandler c.DoubleClick, AddressOf DoubleClicked
                         RemoveHandler c.Click, AddressOf ChangeColor
@@ -421,7 +421,7 @@ Partial Public Class Form1
                 innerArr.Clear()
                 outsideArr.Clear()
                 For Each c As Control In Me.Controls
-                    If TypeOf c Is RichTextBox AndAlso c.Name.Contains("rtbCard" + cardNum.ToString()) Then
+                    If TypeOf c Is RichTextBox AndAlso c.Name.Contains("rtbCard" + cardNum.ToString()) AndAlso Not (cardNum = 1 AndAlso c.Name.Contains("rtbCard10")) Then
                         RemoveHandler c.DoubleClick, AddressOf TransferToLabel
                         AddHandler c.DoubleClick, AddressOf DoubleClicked
                         RemoveHandler c.Click, AddressOf ChangeColor

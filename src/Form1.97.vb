@@ -331,63 +331,64 @@ exitFor:
                     Me.Controls.Find("rtbCard" & line & "O" & bColSet, True)(0).Text = strLine.Substring(beginPosition, 2)
                     beginPosition = beginPosition + 2
 
-                    ' Rows are added in order, so index 0 of each list is row 1 of that column.
+                    ' Rows are added in order, so index 0 of each list is row 1 of that column. B
+                    ' is stored as a number, "07" as "7", as the random fill stores it.
                     If line = 1 Then
-                        strCard1B.Add(Me.Controls.Find("rtbCard" & line & "B" & bColSet, True)(0).Text)
+                        strCard1B.Add(CStr(CInt(Me.Controls.Find("rtbCard" & line & "B" & bColSet, True)(0).Text)))
                         strCard1I.Add(Me.Controls.Find("rtbCard" & line & "I" & bColSet, True)(0).Text)
                         strCard1N.Add(Me.Controls.Find("rtbCard" & line & "N" & bColSet, True)(0).Text)
                         strCard1G.Add(Me.Controls.Find("rtbCard" & line & "G" & bColSet, True)(0).Text)
                         strCard1O.Add(Me.Controls.Find("rtbCard" & line & "O" & bColSet, True)(0).Text)
                     ElseIf line = 2 Then
-                        strCard2B.Add(Me.Controls.Find("rtbCard" & line & "B" & bColSet, True)(0).Text)
+                        strCard2B.Add(CStr(CInt(Me.Controls.Find("rtbCard" & line & "B" & bColSet, True)(0).Text)))
                         strCard2I.Add(Me.Controls.Find("rtbCard" & line & "I" & bColSet, True)(0).Text)
                         strCard2N.Add(Me.Controls.Find("rtbCard" & line & "N" & bColSet, True)(0).Text)
                         strCard2G.Add(Me.Controls.Find("rtbCard" & line & "G" & bColSet, True)(0).Text)
                         strCard2O.Add(Me.Controls.Find("rtbCard" & line & "O" & bColSet, True)(0).Text)
                     ElseIf line = 3 Then
-                        strCard3B.Add(Me.Controls.Find("rtbCard" & line & "B" & bColSet, True)(0).Text)
+                        strCard3B.Add(CStr(CInt(Me.Controls.Find("rtbCard" & line & "B" & bColSet, True)(0).Text)))
                         strCard3I.Add(Me.Controls.Find("rtbCard" & line & "I" & bColSet, True)(0).Text)
                         strCard3N.Add(Me.Controls.Find("rtbCard" & line & "N" & bColSet, True)(0).Text)
                         strCard3G.Add(Me.Controls.Find("rtbCard" & line & "G" & bColSet, True)(0).Text)
                         strCard3O.Add(Me.Controls.Find("rtbCard" & line & "O" & bColSet, True)(0).Text)
                     ElseIf line = 4 Then
-                        strCard4B.Add(Me.Controls.Find("rtbCard" & line & "B" & bColSet, True)(0).Text)
+                        strCard4B.Add(CStr(CInt(Me.Controls.Find("rtbCard" & line & "B" & bColSet, True)(0).Text)))
                         strCard4I.Add(Me.Controls.Find("rtbCard" & line & "I" & bColSet, True)(0).Text)
                         strCard4N.Add(Me.Controls.Find("rtbCard" & line & "N" & bColSet, True)(0).Text)
                         strCard4G.Add(Me.Controls.Find("rtbCard" & line & "G" & bColSet, True)(0).Text)
                         strCard4O.Add(Me.Controls.Find("rtbCard" & line & "O" & bColSet, True)(0).Text)
                     ElseIf line = 5 Then
-                        strCard5B.Add(Me.Controls.Find("rtbCard" & line & "B" & bColSet, True)(0).Text)
+                        strCard5B.Add(CStr(CInt(Me.Controls.Find("rtbCard" & line & "B" & bColSet, True)(0).Text)))
                         strCard5I.Add(Me.Controls.Find("rtbCard" & line & "I" & bColSet, True)(0).Text)
                         strCard5N.Add(Me.Controls.Find("rtbCard" & line & "N" & bColSet, True)(0).Text)
                         strCard5G.Add(Me.Controls.Find("rtbCard" & line & "G" & bColSet, True)(0).Text)
                         strCard5O.Add(Me.Controls.Find("rtbCard" & line & "O" & bColSet, True)(0).Text)
                     ElseIf line = 6 Then
-                        strCard6B.Add(Me.Controls.Find("rtbCard" & line & "B" & bColSet, True)(0).Text)
+                        strCard6B.Add(CStr(CInt(Me.Controls.Find("rtbCard" & line & "B" & bColSet, True)(0).Text)))
                         strCard6I.Add(Me.Controls.Find("rtbCard" & line & "I" & bColSet, True)(0).Text)
                         strCard6N.Add(Me.Controls.Find("rtbCard" & line & "N" & bColSet, True)(0).Text)
                         strCard6G.Add(Me.Controls.Find("rtbCard" & line & "G" & bColSet, True)(0).Text)
                         strCard6O.Add(Me.Controls.Find("rtbCard" & line & "O" & bColSet, True)(0).Text)
                     ElseIf line = 7 Then
-                        strCard7B.Add(Me.Controls.Find("rtbCard" & line & "B" & bColSet, True)(0).Text)
+                        strCard7B.Add(CStr(CInt(Me.Controls.Find("rtbCard" & line & "B" & bColSet, True)(0).Text)))
                         strCard7I.Add(Me.Controls.Find("rtbCard" & line & "I" & bColSet, True)(0).Text)
                         strCard7N.Add(Me.Controls.Find("rtbCard" & line & "N" & bColSet, True)(0).Text)
                         strCard7G.Add(Me.Controls.Find("rtbCard" & line & "G" & bColSet, True)(0).Text)
                         strCard7O.Add(Me.Controls.Find("rtbCard" & line & "O" & bColSet, True)(0).Text)
                     ElseIf line = 8 Then
-                        strCard8B.Add(Me.Controls.Find("rtbCard" & line & "B" & bColSet, True)(0).Text)
+                        strCard8B.Add(CStr(CInt(Me.Controls.Find("rtbCard" & line & "B" & bColSet, True)(0).Text)))
                         strCard8I.Add(Me.Controls.Find("rtbCard" & line & "I" & bColSet, True)(0).Text)
                         strCard8N.Add(Me.Controls.Find("rtbCard" & line & "N" & bColSet, True)(0).Text)
                         strCard8G.Add(Me.Controls.Find("rtbCard" & line & "G" & bColSet, True)(0).Text)
                         strCard8O.Add(Me.Controls.Find("rtbCard" & line & "O" & bColSet, True)(0).Text)
                     ElseIf line = 9 Then
-                        strCard9B.Add(Me.Controls.Find("rtbCard" & line & "B" & bColSet, True)(0).Text)
+                        strCard9B.Add(CStr(CInt(Me.Controls.Find("rtbCard" & line & "B" & bColSet, True)(0).Text)))
                         strCard9I.Add(Me.Controls.Find("rtbCard" & line & "I" & bColSet, True)(0).Text)
                         strCard9N.Add(Me.Controls.Find("rtbCard" & line & "N" & bColSet, True)(0).Text)
                         strCard9G.Add(Me.Controls.Find("rtbCard" & line & "G" & bColSet, True)(0).Text)
                         strCard9O.Add(Me.Controls.Find("rtbCard" & line & "O" & bColSet, True)(0).Text)
                     ElseIf line = 10 Then
-                        strCard10B.Add(Me.Controls.Find("rtbCard" & line & "B" & bColSet, True)(0).Text)
+                        strCard10B.Add(CStr(CInt(Me.Controls.Find("rtbCard" & line & "B" & bColSet, True)(0).Text)))
                         strCard10I.Add(Me.Controls.Find("rtbCard" & line & "I" & bColSet, True)(0).Text)
                         strCard10N.Add(Me.Controls.Find("rtbCard" & line & "N" & bColSet, True)(0).Text)
                         strCard10G.Add(Me.Controls.Find("rtbCard" & line & "G" & bColSet, True)(0).Text)

@@ -49,7 +49,11 @@ Module Helpers
                                    For Each open As Form In Application.OpenForms.Cast(Of Form).ToArray()
                                        If open.GetType().Name = dialog And open.Visible Then
                                            caption = open.Text
-                                           open.DialogResult = result
+                                           If result = DialogResult.OK AndAlso open.AcceptButton IsNot Nothing Then
+                                               open.AcceptButton.PerformClick()
+                                           Else
+                                               open.DialogResult = result
+                                           End If
                                        End If
                                    Next
                                End Sub
