@@ -74,10 +74,11 @@ Partial Public Class Form1
                                         'Line not containing a call, likely older charge line: "Remaining"
                                     Else
                                         'Line contains called call, check if we already have block recorded for it
-                                        If blockNumber.Contains(splitCheckLine1(1)) = False Then
+                                        If blockNumber.Contains(splitCheckLine1(1) & ", ") = False Then
                                             ' blockNumber persists between ticks as a ", "-joined
                                             ' list, so each call text lowers the remaining count
-                                            ' at most once.
+                                            ' at most once. The entry is looked up with its ", ",
+                                            ' so " B - 1" is not found inside " B - 12".
                                             blockNumber = blockNumber & splitCheckLine1(1) & ", "
                                             'List not containing number already, add to list, check if number should be dropped from Remaining
                                             If splitCheckLine2(0).Trim.Length = 1 And IsNumeric(splitCheckLine2(1).Trim) Then
@@ -206,7 +207,7 @@ exitFor:
                                 'Line not containing a call, likely older charge line: "Remaining"
                             Else
                                 'Line contains called call, check if we already have block recorded for it
-                                If blockNumber.Contains(splitCheckLine1(1)) = False Then
+                                If blockNumber.Contains(splitCheckLine1(1) & ", ") = False Then
                                     ' Shares blockNumber with GetTextAndMakeRed, so a call counted
                                     ' here does not lower the remaining count again there.
                                     blockNumber = blockNumber & splitCheckLine1(1) & ", "

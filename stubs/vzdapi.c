@@ -3,7 +3,10 @@
  * in the working directory). The client is "there" when that file exists; reading the chat
  * returns the whole file, and speaking or ESPing appends a line to it. Buttons listed in
  * VZDAPI_BUTTONS (comma-separated numbers) are active. Built to libvzdapi.so, which Mono loads
- * for DllImport("vzdapi.dll"). */
+ * for DllImport("vzdapi.dll").
+ * Mono passes the program's by-reference strings as UTF-8 and reads back one byte per character,
+ * so after use each such buffer is left with one byte per character ('?' for any non-ASCII one),
+ * as an ANSI code page would leave a character it cannot hold. */
 #include <stdio.h>
 #include <stdlib.h>
 #include <string.h>
@@ -25,6 +28,20 @@ static int append(const char *head, const char *txt)
     fprintf(f, "%s%s\n", head, txt);
     fclose(f);
     return 1;
+}
+
+static void one_byte_per_character(char *text)
+{
+    char *read = text, *write = text;
+    while (*read) {
+        unsigned char c = (unsigned char)*read;
+        *write++ = c < 0x80 ? c : '?';
+        if (c >= 0xF0)
+            *write++ = '?'; /* a surrogate pair: two characters */
+        read += c < 0x80 ? 1 : c >= 0xF0 ? 4 : c >= 0xE0 ? 3 : 2;
+    }
+    while (write < read)
+        *write++ = '\0';
 }
 
 int DapiStart(char *appName) { (void)appName; return 1; }
@@ -53,14 +70,23 @@ char *DapiGetText(char *buffer, int length, int timeout)
     return text;
 }
 
-int DapiSpeak(char *txt, int timeout) { (void)timeout; return append("Me: ", txt); }
+int DapiSpeak(char *txt, int timeout)
+{
+    (void)timeout;
+    int done = append("Me: ", txt);
+    one_byte_per_character(txt);
+    return done;
+}
 
 int DapiESP(char *avatar, char *txt, int timeout)
 {
     (void)timeout;
     char head[300];
     snprintf(head, sizeof head, "ESP to %s: ", avatar);
-    return append(head, txt);
+    int done = append(head, txt);
+    one_byte_per_character(avatar);
+    one_byte_per_character(txt);
+    return done;
 }
 
 int DapiIsButtonActive(short number)

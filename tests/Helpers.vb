@@ -34,13 +34,24 @@ Module Helpers
         Raise(control, "MouseClick", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
     End Sub
 
+    ''' <summary>
+    ''' Reads one of Form1's private fields, such as the flags a win raises.
+    ''' </summary>
+    Function Field(form As Form, name As String) As Object
+        Return form.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form)
+    End Function
+
+    Function LastChatLine() As String
+        Return File.ReadAllLines(Chat).Last()
+    End Function
+
     Function Box(form As Form, name As String) As Control
         Return form.Controls.Find(name, True)(0)
     End Function
 
     ''' <summary>
-    ''' Runs action and answers the dialog it shows (a message box unless named) with result;
-    ''' returns the dialog's caption.
+    ''' Runs action and answers the dialog it shows (a message box unless named) with result, by its
+    ''' accept button first where it has one; returns the dialog's caption.
     ''' </summary>
     Function Answer(result As DialogResult, action As Action, Optional dialog As String = "MessageBoxForm") As String
         Dim caption As String = Nothing
@@ -48,8 +59,9 @@ Module Helpers
         AddHandler timer.Tick, Sub()
                                    For Each open As Form In Application.OpenForms.Cast(Of Form).ToArray()
                                        If open.GetType().Name = dialog And open.Visible Then
+                                           Dim clicked = caption IsNot Nothing
                                            caption = open.Text
-                                           If result = DialogResult.OK AndAlso open.AcceptButton IsNot Nothing Then
+                                           If result = DialogResult.OK AndAlso open.AcceptButton IsNot Nothing AndAlso Not clicked Then
                                                open.AcceptButton.PerformClick()
                                            Else
                                                open.DialogResult = result

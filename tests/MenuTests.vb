@@ -23,10 +23,15 @@ Public Class MenuTests
     End Sub
 
     <Fact>
-    Sub AboutOpensTheAboutBox()
+    Sub HelpOpensAboutAndHowToPlay()
         Dim form = Open("Hostess: hi")
         Try
             Assert.Equal("About Bingo Card", Answer(DialogResult.OK, Sub() form.AboutBingoCardToolStripMenuItem.PerformClick(), "Form2"))
+            form.HowToPlayToolStripMenuItem.PerformClick()
+            Dim howToPlay = Bingo_Card.My.MyProject.Forms.Form4
+            Assert.True(howToPlay.Visible)
+            Assert.Contains("Register", howToPlay.txtHowToPlay.Text)
+            howToPlay.Close()
         Finally
             form.Dispose()
         End Try
