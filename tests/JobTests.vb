@@ -118,6 +118,7 @@ Public Class JobTests
             Dim saved = Texts(form)
             form.SaveFileDialog1.FileName = cardSet
             Answer(DialogResult.OK, Sub() form.SaveCurrentCardSetToolStripMenuItem.PerformClick(), "DialogForm")
+            Assert.True(File.Exists(cardSet))
             form.ClearCardsAndRegenerateNumbersToolStripMenuItem.PerformClick()
             Assert.NotEqual(saved, Texts(form))
             form.OpenFileDialog1.FileName = cardSet
