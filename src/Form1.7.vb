@@ -908,6 +908,7 @@ Partial Public Class Form1
         ' The box accepts typing from here on. SelectAll below means the first keystroke replaces
         ' both digits, so the length goes 1 and then 2, and TextChanged acts on the second key.
         ctlBox.ReadOnly = False
+        ctlBox.Focus()
         'highlight text from richtextbox
         ctlBox.SelectAll()
 

@@ -15,6 +15,7 @@ Public Class JobTests
 
     Sub Edit(square As RichTextBox, text As String)
         Raise(square, "DoubleClick", EventArgs.Empty)
+        Assert.True(square.Focused)
         square.Text = text
     End Sub
 
