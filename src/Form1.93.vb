@@ -7,7 +7,7 @@ Partial Public Class Form1
     ''' text.
     ''' </summary>
 
-    Private Sub ComboBoxBingoGame_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles ComboBoxBingoGame.MouseClick
+    Private Sub ComboBoxBingoGame_MouseClick(sender As System.Object, e As System.EventArgs) Handles ComboBoxBingoGame.MouseClick, ComboBoxBingoGame.DropDown
         ' The length passed on the next line comes from Len(str), so the two stay in step if the
         ' buffer size changes.
         Dim str As String = New String(vbNullChar, 32678)
@@ -83,7 +83,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub ComboBoxJackpotGame_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles ComboBoxJackpotGame.MouseClick
+    Private Sub ComboBoxJackpotGame_MouseClick(sender As System.Object, e As System.EventArgs) Handles ComboBoxJackpotGame.MouseClick, ComboBoxJackpotGame.DropDown
         Dim str As String = New String(vbNullChar, 32678)
         RichTextBox1.Text = DapiGetText(str, Len(str), 5000)
 

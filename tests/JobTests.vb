@@ -42,8 +42,8 @@ Public Class JobTests
                         "Hostess: *** The JackPot Game is 'Quads' ***", "Hostess: *** The Bingo Game is 'X Game' ***",
                         "Hostess: *** The JackPot Game is 'BlackOut' ***", "Hostess: B - 7")
         Try
-            LeftClick(form.ComboBoxBingoGame)
-            LeftClick(form.ComboBoxJackpotGame)
+            Raise(form.ComboBoxBingoGame, "DropDown", EventArgs.Empty)
+            Raise(form.ComboBoxJackpotGame, "DropDown", EventArgs.Empty)
             Assert.Equal("X Game", form.ComboBoxBingoGame.Text)
             Assert.Equal("BlackOut", form.ComboBoxJackpotGame.Text)
             Raise(form.ComboBoxJackpotGame, "MouseDown", New MouseEventArgs(MouseButtons.Right, 1, 1, 1, 0))
