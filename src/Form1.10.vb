@@ -27,7 +27,7 @@ Partial Public Class Form1
             Dim strText As String = cControl.Text
             ' CInt accepts leading zeros and spaces: "07" gives 7. A fractional text is rounded to
             ' even, so "7.5" gives 8 and "8.5" gives 8.
-            intNumberToAdd = CInt(strText)
+            intNumberToAdd = CellTextToNumber(strText)
             ' Column k (B=0 to O=4) allows 15k+1 to 15k+15. B is k=0, so 1 to 15.
             If intNumberToAdd >= 1 And intNumberToAdd <= 15 Then
                 ' Number allowed, but is it unique?
@@ -64,7 +64,7 @@ Partial Public Class Form1
 
         If cControl.Name.Contains("rtbCard7I") Then
             Dim strText As String = cControl.Text
-            intNumberToAdd = CInt(strText)
+            intNumberToAdd = CellTextToNumber(strText)
             ' k=1: 16 to 30.
             If intNumberToAdd >= 16 And intNumberToAdd <= 30 Then
                 ' Number allowed, but is it unique?
@@ -90,7 +90,7 @@ Partial Public Class Form1
 
         If cControl.Name.Contains("rtbCard7N") Then
             Dim strText As String = cControl.Text
-            intNumberToAdd = CInt(strText)
+            intNumberToAdd = CellTextToNumber(strText)
             ' k=2: 31 to 45.
             If intNumberToAdd >= 31 And intNumberToAdd <= 45 Then
                 ' Number allowed, but is it unique?
@@ -116,7 +116,7 @@ Partial Public Class Form1
 
         If cControl.Name.Contains("rtbCard7G") Then
             Dim strText As String = cControl.Text
-            intNumberToAdd = CInt(strText)
+            intNumberToAdd = CellTextToNumber(strText)
             ' k=3: 46 to 60.
             If intNumberToAdd >= 46 And intNumberToAdd <= 60 Then
                 ' Number allowed, but is it unique?
@@ -142,7 +142,7 @@ Partial Public Class Form1
 
         If cControl.Name.Contains("rtbCard7O") Then
             Dim strText As String = cControl.Text
-            intNumberToAdd = CInt(strText)
+            intNumberToAdd = CellTextToNumber(strText)
             ' k=4: 61 to 75.
             If intNumberToAdd >= 61 And intNumberToAdd <= 75 Then
                 ' Number allowed, but is it unique?
@@ -187,7 +187,7 @@ Partial Public Class Form1
 
         If cControl.Name.Contains("rtbCard8B") Then
             Dim strText As String = cControl.Text
-            intNumberToAdd = CInt(strText)
+            intNumberToAdd = CellTextToNumber(strText)
             If intNumberToAdd >= 1 And intNumberToAdd <= 15 Then
                 ' Number allowed, but is it unique?
                 If Not strCard8B.Contains(CStr(intNumberToAdd)) Then
@@ -214,7 +214,7 @@ Partial Public Class Form1
 
         If cControl.Name.Contains("rtbCard8I") Then
             Dim strText As String = cControl.Text
-            intNumberToAdd = CInt(strText)
+            intNumberToAdd = CellTextToNumber(strText)
             If intNumberToAdd >= 16 And intNumberToAdd <= 30 Then
                 ' Number allowed, but is it unique?
                 If Not strCard8I.Contains(CStr(intNumberToAdd)) Then
@@ -240,7 +240,7 @@ Partial Public Class Form1
 
         If cControl.Name.Contains("rtbCard8N") Then
             Dim strText As String = cControl.Text
-            intNumberToAdd = CInt(strText)
+            intNumberToAdd = CellTextToNumber(strText)
             If intNumberToAdd >= 31 And intNumberToAdd <= 45 Then
                 ' Number allowed, but is it unique?
                 If Not strCard8N.Contains(CStr(intNumberToAdd)) Then
@@ -266,7 +266,7 @@ Partial Public Class Form1
 
         If cControl.Name.Contains("rtbCard8G") Then
             Dim strText As String = cControl.Text
-            intNumberToAdd = CInt(strText)
+            intNumberToAdd = CellTextToNumber(strText)
             If intNumberToAdd >= 46 And intNumberToAdd <= 60 Then
                 ' Number allowed, but is it unique?
                 If Not strCard8G.Contains(CStr(intNumberToAdd)) Then
@@ -292,7 +292,7 @@ Partial Public Class Form1
 
         If cControl.Name.Contains("rtbCard8O") Then
             Dim strText As String = cControl.Text
-            intNumberToAdd = CInt(strText)
+            intNumberToAdd = CellTextToNumber(strText)
             If intNumberToAdd >= 61 And intNumberToAdd <= 75 Then
                 ' Number allowed, but is it unique?
                 If Not strCard8O.Contains(CStr(intNumberToAdd)) Then
@@ -336,7 +336,7 @@ Partial Public Class Form1
 
         If cControl.Name.Contains("rtbCard9B") Then
             Dim strText As String = cControl.Text
-            intNumberToAdd = CInt(strText)
+            intNumberToAdd = CellTextToNumber(strText)
             If intNumberToAdd >= 1 And intNumberToAdd <= 15 Then
                 ' Number allowed, but is it unique?
                 If Not strCard9B.Contains(CStr(intNumberToAdd)) Then
@@ -363,7 +363,7 @@ Partial Public Class Form1
 
         If cControl.Name.Contains("rtbCard9I") Then
             Dim strText As String = cControl.Text
-            intNumberToAdd = CInt(strText)
+            intNumberToAdd = CellTextToNumber(strText)
             If intNumberToAdd >= 16 And intNumberToAdd <= 30 Then
                 ' Number allowed, but is it unique?
                 If Not strCard9I.Contains(CStr(intNumberToAdd)) Then
@@ -389,7 +389,7 @@ Partial Public Class Form1
 
         If cControl.Name.Contains("rtbCard9N") Then
             Dim strText As String = cControl.Text
-            intNumberToAdd = CInt(strText)
+            intNumberToAdd = CellTextToNumber(strText)
             If intNumberToAdd >= 31 And intNumberToAdd <= 45 Then
                 ' Number allowed, but is it unique?
                 If Not strCard9N.Contains(CStr(intNumberToAdd)) Then
@@ -415,7 +415,7 @@ Partial Public Class Form1
 
         If cControl.Name.Contains("rtbCard9G") Then
             Dim strText As String = cControl.Text
-            intNumberToAdd = CInt(strText)
+            intNumberToAdd = CellTextToNumber(strText)
             If intNumberToAdd >= 46 And intNumberToAdd <= 60 Then
                 ' Number allowed, but is it unique?
                 If Not strCard9G.Contains(CStr(intNumberToAdd)) Then
@@ -441,7 +441,7 @@ Partial Public Class Form1
 
         If cControl.Name.Contains("rtbCard9O") Then
             Dim strText As String = cControl.Text
-            intNumberToAdd = CInt(strText)
+            intNumberToAdd = CellTextToNumber(strText)
             If intNumberToAdd >= 61 And intNumberToAdd <= 75 Then
                 ' Number allowed, but is it unique?
                 If Not strCard9O.Contains(CStr(intNumberToAdd)) Then
@@ -466,5 +466,17 @@ Partial Public Class Form1
         End If
         lblCard1B.Focus()
     End Sub
+
+    ''' <summary>
+    ''' Converts cell text as CInt does. Text that cannot be converted gives 0, which is outside
+    ''' every column's range.
+    ''' </summary>
+    Private Function CellTextToNumber(ByVal strText As String) As Integer
+        Try
+            Return CInt(strText)
+        Catch ex As InvalidCastException
+            Return 0
+        End Try
+    End Function
 
 End Class
