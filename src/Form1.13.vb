@@ -22,22 +22,22 @@ Partial Public Class Form1
             If rtb.Name.Equals("rtbCard" & i & "B1") Then
                 ' The count is per card, not per square, so calling the same corner twice adds 2.
                 arrInt(i) = arrInt(i) + 1
-                strTwo.Add("B1")
+                strTwo.Add(rtb.Name)
             End If
 
             If rtb.Name.Equals("rtbCard" & i & "B5") Then
                 arrInt(i) = arrInt(i) + 1
-                strTwo.Add("B5")
+                strTwo.Add(rtb.Name)
             End If
 
             If rtb.Name.Equals("rtbCard" & i & "O1") Then
                 arrInt(i) = arrInt(i) + 1
-                strTwo.Add("O1")
+                strTwo.Add(rtb.Name)
             End If
 
             If rtb.Name.Equals("rtbCard" & i & "O5") Then
                 arrInt(i) = arrInt(i) + 1
-                strTwo.Add("O5")
+                strTwo.Add(rtb.Name)
             End If
         Next
 
@@ -51,10 +51,11 @@ Partial Public Class Form1
                 ' corner called on it makes 2 again and wins again, and only that new corner is
                 ' painted because the list was just cleared.
                 For Each NameOfControl As String In strTwo
-                    Dim b As Control() = Me.Controls.Find("rtbCard" & i & NameOfControl, True)
+                    If NameOfControl <> "rtbCard" & i & NameOfControl.Substring(NameOfControl.Length - 2) Then Continue For
+                    Dim b As Control() = Me.Controls.Find(NameOfControl, True)
                     ' Find searches nested controls too, and indexing (0) throws if no control has
-                    ' this name. The list holds names from every card, and each of them is painted
-                    ' on card i.
+                    ' this name. The list holds names from every card, and only those of card i
+                    ' are painted.
                     b(0).BackColor = Color.DodgerBlue
                 Next
 
@@ -82,22 +83,22 @@ Partial Public Class Form1
         For i = 1 To 10 Step 1
             If rtb.Name.Equals("rtbCard" & i & "B1") Then
                 arrInt(i) = arrInt(i) + 1
-                strTwo.Add("B1")
+                strTwo.Add(rtb.Name)
             End If
 
             If rtb.Name.Equals("rtbCard" & i & "B5") Then
                 arrInt(i) = arrInt(i) + 1
-                strTwo.Add("B5")
+                strTwo.Add(rtb.Name)
             End If
 
             If rtb.Name.Equals("rtbCard" & i & "O1") Then
                 arrInt(i) = arrInt(i) + 1
-                strTwo.Add("O1")
+                strTwo.Add(rtb.Name)
             End If
 
             If rtb.Name.Equals("rtbCard" & i & "O5") Then
                 arrInt(i) = arrInt(i) + 1
-                strTwo.Add("O5")
+                strTwo.Add(rtb.Name)
             End If
         Next
 
@@ -108,7 +109,8 @@ Partial Public Class Form1
             'Check array for pieces selected
             If arrInt(i) = 2 Then
                 For Each NameOfControl As String In strTwo
-                    Dim b As Control() = Me.Controls.Find("rtbCard" & i & NameOfControl, True)
+                    If NameOfControl <> "rtbCard" & i & NameOfControl.Substring(NameOfControl.Length - 2) Then Continue For
+                    Dim b As Control() = Me.Controls.Find(NameOfControl, True)
                     b(0).BackColor = Color.DodgerBlue
                 Next
 
@@ -135,22 +137,22 @@ Partial Public Class Form1
         For i = 1 To 10 Step 1
             If rtb.Name.Equals("rtbCard" & i & "B1") Then
                 arrInt(i) = arrInt(i) + 1
-                strThree.Add("B1")
+                strThree.Add(rtb.Name)
             End If
 
             If rtb.Name.Equals("rtbCard" & i & "B5") Then
                 arrInt(i) = arrInt(i) + 1
-                strThree.Add("B5")
+                strThree.Add(rtb.Name)
             End If
 
             If rtb.Name.Equals("rtbCard" & i & "O1") Then
                 arrInt(i) = arrInt(i) + 1
-                strThree.Add("O1")
+                strThree.Add(rtb.Name)
             End If
 
             If rtb.Name.Equals("rtbCard" & i & "O5") Then
                 arrInt(i) = arrInt(i) + 1
-                strThree.Add("O5")
+                strThree.Add(rtb.Name)
             End If
         Next
 
@@ -163,7 +165,8 @@ Partial Public Class Form1
                 ' The count goes back to 2 instead. A card at 3 drops to 2, so a fourth corner
                 ' makes 3 and fires again.
                 For Each NameOfControl As String In strThree
-                    Dim b As Control() = Me.Controls.Find("rtbCard" & i & NameOfControl, True)
+                    If NameOfControl <> "rtbCard" & i & NameOfControl.Substring(NameOfControl.Length - 2) Then Continue For
+                    Dim b As Control() = Me.Controls.Find(NameOfControl, True)
                     b(0).BackColor = Color.DodgerBlue
                 Next
 
@@ -190,22 +193,22 @@ Partial Public Class Form1
         For i = 1 To 10 Step 1
             If rtb.Name.Equals("rtbCard" & i & "B1") Then
                 arrInt(i) = arrInt(i) + 1
-                strThree.Add("B1")
+                strThree.Add(rtb.Name)
             End If
 
             If rtb.Name.Equals("rtbCard" & i & "B5") Then
                 arrInt(i) = arrInt(i) + 1
-                strThree.Add("B5")
+                strThree.Add(rtb.Name)
             End If
 
             If rtb.Name.Equals("rtbCard" & i & "O1") Then
                 arrInt(i) = arrInt(i) + 1
-                strThree.Add("O1")
+                strThree.Add(rtb.Name)
             End If
 
             If rtb.Name.Equals("rtbCard" & i & "O5") Then
                 arrInt(i) = arrInt(i) + 1
-                strThree.Add("O5")
+                strThree.Add(rtb.Name)
             End If
         Next
 
@@ -216,7 +219,8 @@ Partial Public Class Form1
             'Check array for pieces selected
             If arrInt(i) = 3 Then
                 For Each NameOfControl As String In strThree
-                    Dim b As Control() = Me.Controls.Find("rtbCard" & i & NameOfControl, True)
+                    If NameOfControl <> "rtbCard" & i & NameOfControl.Substring(NameOfControl.Length - 2) Then Continue For
+                    Dim b As Control() = Me.Controls.Find(NameOfControl, True)
                     b(0).BackColor = Color.DodgerBlue
                 Next
 
