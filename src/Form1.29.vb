@@ -93,9 +93,9 @@ Partial Public Class Form1
                         gridArr.Add(Controls.Find("rtbCard" & i & s & "5", True)(0))
                     Next
                 End If
-                ' Exactly three new lines are needed. Two new lines do not flag, and neither do
-                ' four, so a card that completes four at once is never flagged here.
-                If countTemp = 3 Then
+                ' At least three new lines are needed. Two new lines do not flag, but three or
+                ' more do, so a card that completes four at once is flagged here too.
+                If countTemp >= 3 Then
                     ' Every collected control must be a RichTextBox, or this loop throws on the
                     ' cast.
                     For Each rtb As RichTextBox In gridArr
