@@ -164,7 +164,7 @@ Partial Public Class Form1
                 ' a third kind of line is complete: horz = 2 and diag = 2 passes for any verDia.
                 ' More than one test can pass for the same card; horz = 2, verDia = 2, diag = 2
                 ' passes three of them. Repainting the same cells gives the same result.
-                If horz = 1 And verDia = 3 Then
+                If (horz = 1 Or diag = 1) And verDia = 3 Then
                     ' Each loop casts the collected controls to RichTextBox. Every cell control
                     ' must be a RichTextBox, or the cast throws InvalidCastException.
                     For Each x As RichTextBox In arrHorz
@@ -211,7 +211,7 @@ Partial Public Class Form1
                     flagBingo = True
                 End If
 
-                If horz = 3 And verDia = 1 Then
+                If horz = 3 And (verDia = 1 Or diag = 1) Then
                     For Each x As RichTextBox In arrHorz
                         x.BackColor = Color.DodgerBlue
                         If x.Name.Contains("N3") Then
@@ -219,6 +219,12 @@ Partial Public Class Form1
                         End If
                     Next
                     For Each x As RichTextBox In arrDiag
+                        x.BackColor = Color.DodgerBlue
+                        If x.Name.Contains("N3") Then
+                            x.ForeColor = Color.DodgerBlue
+                        End If
+                    Next
+                    For Each x As RichTextBox In arrVerDia
                         x.BackColor = Color.DodgerBlue
                         If x.Name.Contains("N3") Then
                             x.ForeColor = Color.DodgerBlue
