@@ -141,7 +141,7 @@ Partial Public Class Form1
                 ' lines and one number line give arrCount = 3 and arrCount0 = 1, so this check
                 ' fires. Four letter lines plus one number line give 4 and 1, so this check does
                 ' not fire, but the arrCount = 4 check below does.
-                If arrCount0 = 1 And arrCount = 3 Then
+                If arrCount = 3 And (arrCount0 = 1 Or arrCount1 = 1) Then
                     ' For Each casts each entry to RichTextBox. Every control named rtbCard… must
                     ' be a RichTextBox, or the cast throws here.
                     For Each rtb As RichTextBox In arrList0
@@ -188,9 +188,15 @@ Partial Public Class Form1
                     Next rtb
                     flagJackpot = True
                 End If
-                ' Three number lines plus one letter line; the number lines and any diagonals are
-                ' recoloured.
-                If arrCount0 = 3 And arrCount = 1 Then
+                ' Three number lines plus one letter line or one diagonal; the number lines, any
+                ' letter lines and any diagonals are recoloured.
+                If arrCount0 = 3 And (arrCount = 1 Or arrCount1 = 1) Then
+                    For Each rtb As RichTextBox In arrList
+                        rtb.BackColor = Color.DodgerBlue
+                        If rtb.Name.Contains("N3") Then
+                            rtb.ForeColor = Color.DodgerBlue
+                        End If
+                    Next rtb
                     For Each rtb As RichTextBox In arrList0
                         rtb.BackColor = Color.DodgerBlue
                         If rtb.Name.Contains("N3") Then
