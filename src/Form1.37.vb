@@ -218,7 +218,7 @@ Partial Public Class Form1
                         winningCardRTBs.Add(Me.Controls.Find("rtbCard" + i.ToString + x + "5", True)(0))
                     Next
                 End If
-                If HorizontalFourCount = 4 Then
+                If HorizontalFourCount >= 4 Then
                     ' Every entry was added by the code above, so each one is a square found by
                     ' its rtbCard name. Colouring a duplicate square twice has no further effect.
                     For Each x As RichTextBox In winningCardRTBs
