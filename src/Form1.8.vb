@@ -15,9 +15,9 @@ Partial Public Class Form1
             If (cControl.Name.Contains("rtbCard1B")) Then
                 Dim intTextNumber As Integer
                 Dim strTextNumber As String = cControl.Text
-                ' CInt throws on empty or non-numeric text, and a decimal entry is rounded. So
-                ' "7.5" becomes 8, while "abc" or "" raises an exception before any range check.
-                intTextNumber = CInt(strTextNumber)
+                ' Empty or non-numeric text leaves the value at 0, and a decimal entry is rounded. So
+                ' "7.5" becomes 8, while "abc" or "" fails the range check below.
+                intTextNumber = CellTextToNumber(strTextNumber)
                 ' The range test comes first. An out-of-range entry never reaches the duplicate
                 ' lookup, and both failures show the same message.
                 If (intTextNumber >= 1 And intTextNumber <= 15) Then
@@ -62,7 +62,7 @@ Partial Public Class Form1
             If (cControl.Name.Contains("rtbCard1I")) Then
                 Dim intTextNumber As Integer
                 Dim strTextNumber As String = cControl.Text
-                intTextNumber = CInt(strTextNumber)
+                intTextNumber = CellTextToNumber(strTextNumber)
                 ' 16 to 30 is the second band of fifteen numbers.
                 If (intTextNumber >= 16 And intTextNumber <= 30) Then
                     If Not strCard1I.Contains(intTextNumber) Then
@@ -93,7 +93,7 @@ Partial Public Class Form1
             If (cControl.Name.Contains("rtbCard1N")) Then
                 Dim intTextNumber As Integer
                 Dim strTextNumber As String = cControl.Text
-                intTextNumber = CInt(strTextNumber)
+                intTextNumber = CellTextToNumber(strTextNumber)
                 ' 31 to 45 is the third band of fifteen numbers.
                 If (intTextNumber >= 31 And intTextNumber <= 45) Then
                     If Not strCard1N.Contains(intTextNumber) Then
@@ -124,7 +124,7 @@ Partial Public Class Form1
             If (cControl.Name.Contains("rtbCard1G")) Then
                 Dim intTextNumber As Integer
                 Dim strTextNumber As String = cControl.Text
-                intTextNumber = CInt(strTextNumber)
+                intTextNumber = CellTextToNumber(strTextNumber)
                 ' 46 to 60 is the fourth band of fifteen numbers.
                 If (intTextNumber >= 46 And intTextNumber <= 60) Then
                     If Not strCard1G.Contains(intTextNumber) Then
@@ -155,7 +155,7 @@ Partial Public Class Form1
             If (cControl.Name.Contains("rtbCard1O")) Then
                 Dim intTextNumber As Integer
                 Dim strTextNumber As String = cControl.Text
-                intTextNumber = CInt(strTextNumber)
+                intTextNumber = CellTextToNumber(strTextNumber)
                 ' 61 to 75 is the fifth band of fifteen numbers.
                 If (intTextNumber >= 61 And intTextNumber <= 75) Then
                     If Not strCard1O.Contains(intTextNumber) Then
@@ -199,8 +199,8 @@ Partial Public Class Form1
             If (cControl.Name.Contains("rtbCard2B")) Then
                 Dim intTextNumber As Integer
                 Dim strTextNumber As String = cControl.Text
-                ' Non-numeric or empty text throws here, as it does for card 1.
-                intTextNumber = CInt(strTextNumber)
+                ' Non-numeric or empty text stays at 0 and fails the range check, as it does for card 1.
+                intTextNumber = CellTextToNumber(strTextNumber)
                 If (intTextNumber >= 1 And intTextNumber <= 15) Then
                     If Not strCard2B.Contains(intTextNumber) Then
                         ' The previous number must be present in strCard2B for the in-place
@@ -231,7 +231,7 @@ Partial Public Class Form1
             If (cControl.Name.Contains("rtbCard2I")) Then
                 Dim intTextNumber As Integer
                 Dim strTextNumber As String = cControl.Text
-                intTextNumber = CInt(strTextNumber)
+                intTextNumber = CellTextToNumber(strTextNumber)
                 If (intTextNumber >= 16 And intTextNumber <= 30) Then
                     If Not strCard2I.Contains(intTextNumber) Then
                         ' The previous number must be present in strCard2I, otherwise the index is
@@ -262,7 +262,7 @@ Partial Public Class Form1
             If (cControl.Name.Contains("rtbCard2N")) Then
                 Dim intTextNumber As Integer
                 Dim strTextNumber As String = cControl.Text
-                intTextNumber = CInt(strTextNumber)
+                intTextNumber = CellTextToNumber(strTextNumber)
                 If (intTextNumber >= 31 And intTextNumber <= 45) Then
                     If Not strCard2N.Contains(intTextNumber) Then
                         ' The previous number must be present in strCard2N, otherwise the index is
@@ -293,7 +293,7 @@ Partial Public Class Form1
             If (cControl.Name.Contains("rtbCard2G")) Then
                 Dim intTextNumber As Integer
                 Dim strTextNumber As String = cControl.Text
-                intTextNumber = CInt(strTextNumber)
+                intTextNumber = CellTextToNumber(strTextNumber)
                 If (intTextNumber >= 46 And intTextNumber <= 60) Then
                     If Not strCard2G.Contains(intTextNumber) Then
                         ' The previous number must be present in strCard2G, otherwise the index is
@@ -324,7 +324,7 @@ Partial Public Class Form1
             If (cControl.Name.Contains("rtbCard2O")) Then
                 Dim intTextNumber As Integer
                 Dim strTextNumber As String = cControl.Text
-                intTextNumber = CInt(strTextNumber)
+                intTextNumber = CellTextToNumber(strTextNumber)
                 If (intTextNumber >= 61 And intTextNumber <= 75) Then
                     If Not strCard2O.Contains(intTextNumber) Then
                         ' The previous number must be present in strCard2O, otherwise the index is
@@ -366,8 +366,8 @@ Partial Public Class Form1
             If (cControl.Name.Contains("rtbCard3B")) Then
                 Dim intTextNumber As Integer
                 Dim strTextNumber As String = cControl.Text
-                ' Non-numeric or empty text throws here, as it does for the other cards.
-                intTextNumber = CInt(strTextNumber)
+                ' Non-numeric or empty text stays at 0 and fails the range check, as it does for the other cards.
+                intTextNumber = CellTextToNumber(strTextNumber)
                 If (intTextNumber >= 1 And intTextNumber <= 15) Then
                     If Not strCard3B.Contains(intTextNumber) Then
                         ' The previous number must be present in strCard3B for the in-place
@@ -398,7 +398,7 @@ Partial Public Class Form1
             If (cControl.Name.Contains("rtbCard3I")) Then
                 Dim intTextNumber As Integer
                 Dim strTextNumber As String = cControl.Text
-                intTextNumber = CInt(strTextNumber)
+                intTextNumber = CellTextToNumber(strTextNumber)
                 If (intTextNumber >= 16 And intTextNumber <= 30) Then
                     If Not strCard3I.Contains(intTextNumber) Then
                         ' The previous number must be present in strCard3I, otherwise the index is
@@ -429,7 +429,7 @@ Partial Public Class Form1
             If (cControl.Name.Contains("rtbCard3N")) Then
                 Dim intTextNumber As Integer
                 Dim strTextNumber As String = cControl.Text
-                intTextNumber = CInt(strTextNumber)
+                intTextNumber = CellTextToNumber(strTextNumber)
                 If (intTextNumber >= 31 And intTextNumber <= 45) Then
                     If Not strCard3N.Contains(intTextNumber) Then
                         ' The previous number must be present in strCard3N, otherwise the index is
@@ -460,7 +460,7 @@ Partial Public Class Form1
             If (cControl.Name.Contains("rtbCard3G")) Then
                 Dim intTextNumber As Integer
                 Dim strTextNumber As String = cControl.Text
-                intTextNumber = CInt(strTextNumber)
+                intTextNumber = CellTextToNumber(strTextNumber)
                 If (intTextNumber >= 46 And intTextNumber <= 60) Then
                     If Not strCard3G.Contains(intTextNumber) Then
                         ' The previous number must be present in strCard3G, otherwise the index is
@@ -491,7 +491,7 @@ Partial Public Class Form1
             If (cControl.Name.Contains("rtbCard3O")) Then
                 Dim intTextNumber As Integer
                 Dim strTextNumber As String = cControl.Text
-                intTextNumber = CInt(strTextNumber)
+                intTextNumber = CellTextToNumber(strTextNumber)
                 If (intTextNumber >= 61 And intTextNumber <= 75) Then
                     If Not strCard3O.Contains(intTextNumber) Then
                         ' The previous number must be present in strCard3O, otherwise the index is
