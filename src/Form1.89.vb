@@ -6,8 +6,8 @@ Partial Public Class Form1
     ''' Looks for a finished three-by-three block on each registered card. Squares are named
     ''' rtbCard{card}{column letter}{row}, such as rtbCard7G4. A five-by-five card has nine such
     ''' blocks: three column spans (B-I-N, I-N-G, N-G-O) times three row spans (1-3, 2-4, 3-5). A
-    ''' block is finished when all nine squares are Red or DodgerBlue. A win is applied only when
-    ''' exactly one finished block on a card is new.
+    ''' block is finished when all nine squares are Red or DodgerBlue. A win is applied when at
+    ''' least one finished block on a card is new.
     ''' </summary>
     Private Sub SetOf9()
         Dim i As Integer
@@ -203,11 +203,11 @@ Partial Public Class Form1
                 End If
 
 
-                ' Exactly nine means exactly one block on this card is newly finished. A count of
+                ' Nine means one block on this card is newly finished. A count of
                 ' 0 means none. If two blocks finish in the same pass, for example B-I-N at rows
-                ' 1-3 and at rows 2-4, the count is 18. Then neither block is highlighted and
-                ' flagBingo is not set by this card.
-                If bingolist.Count = 9 Then
+                ' 1-3 and at rows 2-4, the count is 18. Then both blocks are highlighted and
+                ' flagBingo is set by this card.
+                If bingolist.Count >= 9 Then
                     ' Each item is cast to RichTextBox here. A control with a square's name but
                     ' another type throws InvalidCastException.
                     For Each rtbNum In bingolist
