@@ -38,11 +38,11 @@ Partial Public Class Form1
                 strResult = CType(cControl.Text, String)
 
                 'We convert value to a integer so that it can be assigned to the card. 
-                iCardNum = CInt(strResult)
+                iCardNum = CellTextToNumber(strResult)
 
                 ' iCardNum comes from CInt, which rounds fractional text to the nearest whole
                 ' number with halves going to even, so "15.4" is tested as 15 and "15.5" as 16.
-                ' Empty or non-numeric text throws before this check. Column B accepts 1 to 15
+                ' Empty or non-numeric text is tested as 0. Column B accepts 1 to 15
                 ' inclusive. Each column covers 15 numbers, and column k runs from 15k-14 to 15k,
                 ' so B is k=1.
                 If iCardNum >= 1 And iCardNum <= 15 Then
@@ -110,7 +110,7 @@ Partial Public Class Form1
                 strResult = CType(cControl.Text, String)
 
                 'We convert value to a integer so that it can be assigned to the card. 
-                iCardNum = CInt(strResult)
+                iCardNum = CellTextToNumber(strResult)
 
                 If iCardNum >= 16 And iCardNum <= 30 Then
                     'Check if the number already exsits on the Card. 
@@ -162,7 +162,7 @@ Partial Public Class Form1
                 'Retrieves the Card Value 
                 strResult = CType(cControl.Text, String)
                 'We convert value to a integer so that it can be assigned to the card. 
-                iCardNum = CInt(strResult)
+                iCardNum = CellTextToNumber(strResult)
                 ' Column N is k=3, so it accepts 31 to 45 inclusive. Every box matched to this
                 ' column goes through this check.
                 If iCardNum >= 31 And iCardNum <= 45 Then
@@ -215,7 +215,7 @@ Partial Public Class Form1
                 'Retrieves the Card Value 
                 strResult = CType(cControl.Text, String)
                 'We convert value to a integer so that it can be assigned to the card. 
-                iCardNum = CInt(strResult)
+                iCardNum = CellTextToNumber(strResult)
                 ' Column G is k=4, so it accepts 46 to 60 inclusive.
                 If iCardNum >= 46 And iCardNum <= 60 Then
                     'Check if the number already exsits on the Card. 
@@ -265,7 +265,7 @@ Partial Public Class Form1
                 'Retrieves the Card Value 
                 strResult = CType(cControl.Text, String)
                 'We convert value to a integer so that it can be assigned to the card. 
-                iCardNum = CInt(strResult)
+                iCardNum = CellTextToNumber(strResult)
                 ' Column O is k=5, so it accepts 61 to 75 inclusive, the top of the 75-number
                 ' range.
                 If iCardNum >= 61 And iCardNum <= 75 Then
@@ -337,10 +337,10 @@ Partial Public Class Form1
                 strResult = CType(cControl.Text, String)
 
                 'We convert value to a integer so that it can be assigned to the card. 
-                iCardNum = CInt(strResult)
+                iCardNum = CellTextToNumber(strResult)
 
-                ' B range is 1 to 15. CInt has already rounded fractional text and thrown on text
-                ' that is not numeric.
+                ' B range is 1 to 15. CInt has already rounded fractional text, and text that is
+                ' not numeric is tested as 0.
                 If iCardNum >= 1 And iCardNum <= 15 Then
                     'Check if the number already exsits on the Card, 
                     If strCard5B.Contains(CType(iCardNum, String)) = False Then
@@ -391,7 +391,7 @@ Partial Public Class Form1
                 strResult = CType(cControl.Text, String)
 
                 'We convert value to a integer so that it can be assigned to the card. 
-                iCardNum = CInt(strResult)
+                iCardNum = CellTextToNumber(strResult)
 
                 If iCardNum >= 16 And iCardNum <= 30 Then
                     'Check if the number already exsits on the Card. 
@@ -441,7 +441,7 @@ Partial Public Class Form1
                 'Retrieves the Card Value 
                 strResult = CType(cControl.Text, String)
                 'We convert value to a integer so that it can be assigned to the card. 
-                iCardNum = CInt(strResult)
+                iCardNum = CellTextToNumber(strResult)
                 ' N range is 31 to 45.
                 If iCardNum >= 31 And iCardNum <= 45 Then
                     'Check if the number already exsits on the Card. 
@@ -491,7 +491,7 @@ Partial Public Class Form1
                 'Retrieves the Card Value 
                 strResult = CType(cControl.Text, String)
                 'We convert value to a integer so that it can be assigned to the card. 
-                iCardNum = CInt(strResult)
+                iCardNum = CellTextToNumber(strResult)
                 ' G range is 46 to 60.
                 If iCardNum >= 46 And iCardNum <= 60 Then
                     'Check if the number already exsits on the Card. 
@@ -540,7 +540,7 @@ Partial Public Class Form1
                 'Retrieves the Card Value 
                 strResult = CType(cControl.Text, String)
                 'We convert value to a integer so that it can be assigned to the card. 
-                iCardNum = CInt(strResult)
+                iCardNum = CellTextToNumber(strResult)
                 ' O range is 61 to 75.
                 If iCardNum >= 61 And iCardNum <= 75 Then
                     'Check if the number already exsits on the Card. 
@@ -609,10 +609,10 @@ Partial Public Class Form1
                 strResult = CType(cControl.Text, String)
 
                 'We convert value to a integer so that it can be assigned to the card. 
-                iCardNum = CInt(strResult)
+                iCardNum = CellTextToNumber(strResult)
 
-                ' B range is 1 to 15. CInt has already rounded fractional text and thrown on text
-                ' that is not numeric.
+                ' B range is 1 to 15. CInt has already rounded fractional text, and text that is
+                ' not numeric is tested as 0.
                 If iCardNum >= 1 And iCardNum <= 15 Then
                     'Check if the number already exsits on the Card, 
                     If strCard6B.Contains(CType(iCardNum, String)) = False Then
@@ -663,7 +663,7 @@ Partial Public Class Form1
                 strResult = CType(cControl.Text, String)
 
                 'We convert value to a integer so that it can be assigned to the card. 
-                iCardNum = CInt(strResult)
+                iCardNum = CellTextToNumber(strResult)
 
                 If iCardNum >= 16 And iCardNum <= 30 Then
                     'Check if the number already exsits on the Card. 
@@ -713,7 +713,7 @@ Partial Public Class Form1
                 'Retrieves the Card Value 
                 strResult = CType(cControl.Text, String)
                 'We convert value to a integer so that it can be assigned to the card. 
-                iCardNum = CInt(strResult)
+                iCardNum = CellTextToNumber(strResult)
                 ' N range is 31 to 45.
                 If iCardNum >= 31 And iCardNum <= 45 Then
                     'Check if the number already exsits on the Card. 
@@ -763,7 +763,7 @@ Partial Public Class Form1
                 'Retrieves the Card Value 
                 strResult = CType(cControl.Text, String)
                 'We convert value to a integer so that it can be assigned to the card. 
-                iCardNum = CInt(strResult)
+                iCardNum = CellTextToNumber(strResult)
                 ' G range is 46 to 60.
                 If iCardNum >= 46 And iCardNum <= 60 Then
                     'Check if the number already exsits on the Card. 
@@ -812,7 +812,7 @@ Partial Public Class Form1
                 'Retrieves the Card Value 
                 strResult = CType(cControl.Text, String)
                 'We convert value to a integer so that it can be assigned to the card. 
-                iCardNum = CInt(strResult)
+                iCardNum = CellTextToNumber(strResult)
                 ' O range is 61 to 75.
                 If iCardNum >= 61 And iCardNum <= 75 Then
                     'Check if the number already exsits on the Card. 
