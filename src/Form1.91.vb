@@ -127,8 +127,8 @@ Partial Public Class Form1
 
                 ' Each qualifying block adds 16 entries. So the count is 0 when no block
                 ' qualified, 16 when exactly one did, and 32 or more when several did in the same
-                ' pass. This branch runs only at exactly 16.
-                If lstBox.Count = 16 Then
+                ' pass. This branch runs at 16 or more.
+                If lstBox.Count >= 16 Then
                     ' For Each casts each entry to RichTextBox. Every collected square control
                     ' must therefore be a RichTextBox, or the loop throws InvalidCastException
                     ' partway through the highlight.
