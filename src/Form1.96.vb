@@ -454,12 +454,12 @@ Partial Public Class Form1
             PrevName = NamesToChange.Items.Item(i).Text
             hwnd = FindWindow(vbNullString, PrevName)
             ' FindWindow returns one window per call, and a renamed window no longer matches, so
-            ' the loop walks every window sharing the title. A title listed twice finds nothing on
-            ' its second pass.
+            ' the loop walks the windows sharing the title until one cannot be renamed. A title
+            ' listed twice finds nothing on its second pass.
             While hwnd > 0
                 ' The prefix "VZones " is 7 characters long, and UndoRenameVzones strips it with
                 ' Mid(..., 8).
-                SetWindowText(hwnd, "VZones " & PrevName.ToString)
+                If SetWindowText(hwnd, "VZones " & PrevName.ToString) = 0 Then Exit While
                 NamesChanged.Items.Add(hwnd)
                 hwnd = FindWindow(vbNullString, PrevName)
             End While
