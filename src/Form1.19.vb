@@ -71,7 +71,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' A card wins when exactly two lines are newly complete, checking the entry lines, the five
+    ''' A card wins when two or more lines are newly complete, checking the entry lines, the five
     ''' cross lines and both diagonals. counter is reset for each card because it is declared inside
     ''' the loop.
     ''' </summary>
@@ -132,8 +132,8 @@ Partial Public Class Form1
                     twoLineArr.Add(Me.Controls.Find("rtbCard" & a & "B5", True)(0))
                     counter += 1
                 End If
-                ' Three or more new lines on one card do not reach this branch.
-                If counter = 2 Then
+                ' Three or more new lines on one card win as two do.
+                If counter >= 2 Then
                     ' Each element is cast to RichTextBox, so a cell of another control type
                     ' throws here. A cell shared by two lines appears twice and is just painted
                     ' twice.

@@ -43,7 +43,7 @@ Partial Public Class Form1
                         And (Me.Controls.Find("rtbCard" & i & lineNum & "5", True)(0).BackColor = Color.Red Or Me.Controls.Find("rtbCard" & i & lineNum & "5", True)(0).BackColor = Color.DodgerBlue) Then
 
                         ' The squares are kept so they can be recoloured if this card reaches
-                        ' exactly two lines. A square shared by two counted lines is added twice,
+                        ' two lines. A square shared by two counted lines is added twice,
                         ' which only recolours it twice.
                         twoLineArr.Add(Me.Controls.Find("rtbCard" & i & lineNum & "1", True)(0))
                         twoLineArr.Add(Me.Controls.Find("rtbCard" & i & lineNum & "2", True)(0))
@@ -128,7 +128,7 @@ Partial Public Class Form1
                 End If
 
                 ' Change the color if there is a two easy line
-                If numLine = 2 Then
+                If numLine >= 2 Then
                     ' Each stored control is cast to RichTextBox here, so every rtbCard control
                     ' must be a RichTextBox.
                     Dim linerichTextB As RichTextBox

@@ -5,7 +5,7 @@ Partial Public Class Form1
 
 #Region "Check for 2 lines Button"
     ''' <summary>
-    ''' Checks each of the ten cards. A card with exactly two newly completed lines has their
+    ''' Checks each of the ten cards. A card with two or more newly completed lines has their
     ''' squares turned DodgerBlue and sets flagBingo. A control named "rtbCard" &amp; card &amp;
     ''' letter &amp; square must exist for every square looked up, or Find(...)(0) throws.
     ''' </summary>
@@ -71,10 +71,10 @@ Partial Public Class Form1
                     End If
                 Next
 
-                ' Exactly two lines is required, so a card with three or more is left unmarked. A
+                ' Two or more lines are required, so a card with three is marked as well. A
                 ' line down plus a line across queues 10 squares, with the square they share
                 ' appearing twice.
-                If counter = 2 Then
+                If counter >= 2 Then
                     For Each item As RichTextBox In twoLineArr
                         item.BackColor = Color.DodgerBlue
                     Next

@@ -2,7 +2,7 @@ Partial Public Class Form1
     Inherits Form
 
     ''' <summary>
-    ''' Checks cards 1 to 10 and raises flagJackpot when a card has exactly two new complete lines,
+    ''' Checks cards 1 to 10 and raises flagJackpot when a card has two or more new complete lines,
     ''' highlighting their squares.
     ''' </summary>
     Private Sub TwoHardLineJackpot()
@@ -49,9 +49,9 @@ Partial Public Class Form1
                 Next
 
 
-                ' Exactly two: one existing blue line plus two new ones gives val = 2 and wins,
-                ' but three new ones do not.
-                If val = 2 Then
+                ' Two or more: one existing blue line plus two new ones gives val = 2 and wins,
+                ' and so do three new ones.
+                If val >= 2 Then
                     For Each x As RichTextBox In twoLineArr
                         ' Turning them DodgerBlue makes later runs skip these lines as already
                         ' counted.

@@ -7,7 +7,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Scans registered cards 1 to 10 over eight lines: columns B, I, G, O and rows 1, 2, 4, 5.
     ''' Column N and row 3 are never checked. A line counts when every box is Red or DodgerBlue but
-    ''' not all DodgerBlue. A card with exactly three counting lines gets those boxes turned
+    ''' not all DodgerBlue. A card with three or more counting lines gets those boxes turned
     ''' DodgerBlue and sets flagJackpot.
     ''' </summary>
     Private Sub ThreeHardLinesJackpot()
@@ -59,7 +59,7 @@ Partial Public Class Form1
                     matchFlag += 1
 
                     ' Boxes are only collected here; they are recolored only if the card reaches
-                    ' exactly three lines.
+                    ' three lines.
                     For n As Integer = 1 To 5
                         arrList.Add(Me.Controls.Find("rtbCard" & i & "B" & n, True)(0))
                     Next n
@@ -252,10 +252,10 @@ Partial Public Class Form1
 
                 End If
 
-                ' Exactly three are needed; four or more counting lines give no jackpot. For
+                ' Three or more are needed, so four counting lines give a jackpot too. For
                 ' example, column B, column O and row 1 all marked gives 3 lines and 15 entries,
                 ' with B1 and O1 listed twice; coloring them twice is harmless.
-                If matchFlag = 3 Then
+                If matchFlag >= 3 Then
 
                     ' Every collected item must be a RichTextBox, or the implicit cast in this
                     ' loop throws.

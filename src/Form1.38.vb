@@ -3,8 +3,8 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Scans each registered card for columns B, I, G, O and rows 1, 2, 4, 5 whose cells are all
-    ''' called. The N column and row 3 are never tested. A card wins only with exactly four such
-    ''' lines: three, or five and more, leave it unchanged. Each card is judged on its own, so
+    ''' called. The N column and row 3 are never tested. A card wins with four or more such
+    ''' lines: three leave it unchanged. Each card is judged on its own, so
     ''' several cards can win in one call.
     ''' </summary>
     Private Sub FourHardLinesJackpot()
@@ -165,8 +165,8 @@ Partial Public Class Form1
                     Next
                 End If
 
-                ' if count = 4
-                If count = 4 Then
+                ' if count >= 4
+                If count >= 4 Then
                     ' A cell where a counted row and column cross is added twice, and painting it
                     ' twice has no further effect. Example: columns B and O plus rows 1 and 5 give
                     ' count 4 and 20 entries. The corners B1, B5, O1 and O5 each appear twice, so

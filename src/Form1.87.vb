@@ -3,7 +3,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Scans each registered card for 2x2 blocks of marked squares. A square counts as marked when
-    ''' its BackColor is Red or DodgerBlue. A card wins only when exactly one block qualifies.
+    ''' its BackColor is Red or DodgerBlue. A card wins when one or more blocks qualify.
     ''' Square names are built as "rtbCard" + card + column letter + row, e.g. card 4, column I, row
     ''' 3 gives "rtbCard4I3".
     ''' </summary>
@@ -305,15 +305,15 @@ Partial Public Class Form1
                     rtbList.Add(Me.Controls.Find("rtbCard" & c & "O" & ctrY, True)(0))
                 End If
 
-                ' A count of exactly 4 means exactly one block qualified on this card. Example:
+                ' A count of 4 or more means one or more blocks qualified on this card. Example:
                 ' B2, B3, I2 and I3 are Red and nothing else is marked, so only the B-I block at
                 ' rows 2-3 adds entries, giving a count of 4 and a win. If I2, I3, N2 and N3 are
                 ' also marked, the I-N block at rows 2-3 adds four more, the count becomes 8, and
-                ' nothing is highlighted or flagged. Zero blocks gives 0, which is also no win.
-                If rtbList.Count = 4 Then
+                ' both blocks are highlighted. Zero blocks gives 0, which is no win.
+                If rtbList.Count >= 4 Then
                     ' Every entry must be a RichTextBox, or the loop's cast throws. The list holds
-                    ' exactly the four squares of the single qualifying block, so each is
-                    ' recolored once.
+                    ' the four squares of each qualifying block, so a shared square is
+                    ' recolored twice.
                     For Each rtb As RichTextBox In rtbList
                         rtb.BackColor = Color.DodgerBlue
                         ' Only the N3 square also has its ForeColor set to DodgerBlue, which makes

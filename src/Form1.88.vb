@@ -5,7 +5,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Scans every registered card for a 2×2 block whose four cells are Red or DodgerBlue. When a
-    ''' card has exactly one such block, its cells are painted as won and flagJackpot is set. Every
+    ''' card has one or more such blocks, their cells are painted as won and flagJackpot is set. Every
     ''' label and cell is looked up by name through Controls.Find, searching nested containers, and
     ''' each lookup takes element (0). If a named control is missing, the returned array is empty
     ''' and the index throws. VB's And and Or evaluate both sides, so every cell named in a
@@ -217,11 +217,10 @@ Partial Public Class Form1
                     listSetOf4.Add(Me.Controls.Find("rtbCard" & countRows & "O" & countColumn2, True)(0))
                 End If
 
-                ' Exactly 4 entries means exactly one block qualified on this card. Two qualifying
-                ' blocks give 8 entries, even when they overlap and share cells. In that case
-                ' nothing is painted and no jackpot is flagged for this card. With no qualifying
-                ' block the count is 0 and the card is left as it is.
-                If listSetOf4.Count = 4 Then
+                ' 4 entries means one block qualified on this card. Two qualifying blocks give 8
+                ' entries, even when they overlap and share cells, and both are painted. With no
+                ' qualifying block the count is 0 and the card is left as it is.
+                If listSetOf4.Count >= 4 Then
                     ' Each entry is cast to RichTextBox, so every cell named rtbCard… must be a
                     ' RichTextBox control or the loop throws InvalidCastException.
                     For Each rtb As RichTextBox In listSetOf4

@@ -5,8 +5,8 @@ Partial Public Class Form1
 	''' Looks for a jackpot on each registered card: a 3x3 block whose nine squares are all Red or
 	''' DodgerBlue, with at least one not yet DodgerBlue. There are nine candidate blocks, one for
 	''' each pair of three adjacent columns (B-I-N, I-N-G, N-G-O) and three consecutive rows
-	''' starting at row 1, 2 or 3. A card wins only when exactly one block qualifies. The winning
-	''' block is repainted DodgerBlue and flagJackpot is set. Cards are checked independently, so
+	''' starting at row 1, 2 or 3. A card wins when one or more blocks qualify. The winning
+	''' blocks are repainted DodgerBlue and flagJackpot is set. Cards are checked independently, so
 	''' several cards can win in one call.
 	''' </summary>
 	Private Sub SetOf9Jackpot()
@@ -189,11 +189,10 @@ Partial Public Class Form1
 				End If
 
 
-				' Nine means exactly one of the nine blocks qualified. Zero means none qualified.
+				' Nine means one of the nine blocks qualified. Zero means none qualified.
 				' Eighteen or more means several did, for example B-I-N on rows 1 to 3 and on rows
-				' 2 to 4 both fully marked. In that case nothing is highlighted and the flag is
-				' left as it was.
-				If jButtons.Count = 9 Then
+				' 2 to 4 both fully marked. In that case all of them are highlighted.
+				If jButtons.Count >= 9 Then
 					' The For Each converts each collected control to RichTextBox, so a control of
 					' another type under an "rtbCard" name throws InvalidCastException here.
 					For Each R As RichTextBox In jButtons

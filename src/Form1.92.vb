@@ -135,11 +135,10 @@ Partial Public Class Form1
                     lstRtb.Add(Me.Controls.Find("rtbCard" & n1 & "O" & indexOf4, True)(0))
                 End If
 
-                ' Each qualifying block adds exactly 16 squares, so recolouring happens only when
-                ' exactly one of the four blocks qualified on this card. With two, three or four
-                ' the count is 32, 48 or 64, and with none it is 0. In all of those cases the card
-                ' is left unchanged and the flag is not touched.
-                If lstRtb.Count = 16 Then
+                ' Each qualifying block adds exactly 16 squares, so recolouring happens when one
+                ' or more of the four blocks qualified on this card. With two, three or four the
+                ' count is 32, 48 or 64, and with none it is 0, which leaves the card unchanged.
+                If lstRtb.Count >= 16 Then
                     ' The loop variable is typed RichTextBox, so every collected control must be
                     ' one. A control of another type with a matching name raises
                     ' InvalidCastException here.
