@@ -16,9 +16,8 @@ Partial Public Class Form1
             If cControl.Name.Contains("rtbCard10B") Then
                 Dim x As String
                 x = cControl.Text
-                ' CInt throws on empty or non-numeric text, so this must only run after the cell
-                ' holds something convertible.
-                num = CInt(x)
+                ' Empty or non-numeric text gives 0, which fails the range check below.
+                num = CellTextToNumber(x)
                 If num >= 1 And num <= 15 Then
                     ' Duplicates are judged against the whole column list, which still holds the
                     ' previous value at this point. A number already in another cell of the column
@@ -51,7 +50,7 @@ Partial Public Class Form1
             If cControl.Name.Contains("rtbCard10I") Then
                 Dim x As String
                 x = cControl.Text
-                num = CInt(x)
+                num = CellTextToNumber(x)
                 If num >= 16 And num <= 30 Then
                     If Not strCard10I.Contains(num) Then
                         Dim index As Integer = strCard10I.IndexOf(CInt(number))
@@ -75,7 +74,7 @@ Partial Public Class Form1
             If cControl.Name.Contains("rtbCard10N") Then
                 Dim x As String
                 x = cControl.Text
-                num = CInt(x)
+                num = CellTextToNumber(x)
                 If num >= 31 And num <= 45 Then
                     If Not strCard10N.Contains(num) Then
                         Dim index As Integer = strCard10N.IndexOf(CInt(number))
@@ -99,7 +98,7 @@ Partial Public Class Form1
             If cControl.Name.Contains("rtbCard10G") Then
                 Dim x As String
                 x = cControl.Text
-                num = CInt(x)
+                num = CellTextToNumber(x)
                 If num >= 46 And num <= 60 Then
                     If Not strCard10G.Contains(num) Then
                         Dim index As Integer = strCard10G.IndexOf(CInt(number))
@@ -123,7 +122,7 @@ Partial Public Class Form1
             If cControl.Name.Contains("rtbCard10O") Then
                 Dim x As String
                 x = cControl.Text
-                num = CInt(x)
+                num = CellTextToNumber(x)
                 If num >= 61 And num <= 75 Then
                     If Not strCard10O.Contains(num) Then
                         Dim index As Integer = strCard10O.IndexOf(CInt(number))
