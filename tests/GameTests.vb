@@ -4,6 +4,7 @@ Imports Xunit
 ''' <summary>
 ''' Every game of the lists wins on one set of its squares on card 1, clicked in order (N3, the
 ''' free square, is marked from the start), through the bingo list and through the jackpot list.
+''' The last square of a second set completes more lines or blocks at once than the game needs.
 ''' </summary>
 Public Class GameTests
 
@@ -70,7 +71,16 @@ Twisted T: B1 I1 N1 G1 O1 N2 N4 N5
 Two Of Each: B1 B2 B3 B4 B5 G1 G2 G3 G4 G5 I2 N2 O2 I4 N4 O4 O5 O1
 W Game: B1 B2 B3 B4 B5 O1 O2 O3 O4 O5 I4 G4
 X Game: B1 I2 G4 O5 O1 G2 I4 B5
-Z Game: B1 I1 N1 G1 O1 G2 I4 B5 I5 N5 G5 O5"
+Z Game: B1 I1 N1 G1 O1 G2 I4 B5 I5 N5 G5 O5
+2 Easy Lines: B1 B2 B3 B4 B5 I2 I3 I4 I5 N1 G1 O1 I1
+2 Hard Lines: B1 B2 B3 B4 B5 I2 I3 I4 I5 N1 G1 O1 I1
+3 Hard Lines: B1 B2 B3 B4 B5 I1 I2 I3 I4 I5 G2 G3 G4 G5 N1 O1 G1
+4 Easy Lines: B1 B2 B3 B4 B5 I1 I2 I3 I4 I5 G1 G2 G3 G4 G5 O5
+4 Easy Lines: B1 I1 N1 G1 O1 B2 I2 N2 G2 O2 B4 I4 N4 G4 O4 O3 O5
+4 Hard Lines: B1 B2 B3 B4 B5 I1 I2 I3 I4 I5 G1 G2 G3 G4 G5 O2 O3 O4 O5 N1 O1
+Set-of-16: B1 B2 B4 B5 I1 I2 I3 I4 I5 N1 N2 N4 N5 G1 G2 G3 G4 G5 B3
+Set-of-4: B1 B2 I2 N1 N2 I1
+Set-of-9: B1 B3 B4 I1 I2 I3 I4 N1 N2 N4 B2"
 
     Public Shared Function Games() As IEnumerable(Of Object())
         Return From line In Wins.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)

@@ -27,7 +27,7 @@ Public Class JobTests
             Dim unused = Enumerable.Range(16, 15).Select(Function(n) n.ToString()).First(Function(n) Not column.Contains(n))
             Assert.Null(Answer(DialogResult.OK, Sub() Edit(form.rtbCard1I1, unused)))
             Assert.Equal(unused, form.rtbCard1I1.Text)
-            For Each refused In {"45", form.rtbCard1I2.Text}
+            For Each refused In {"45", "ab", form.rtbCard1I2.Text}
                 Assert.Equal("Number Not Valid!", Answer(DialogResult.OK, Sub() Edit(form.rtbCard1I1, refused)))
                 Assert.Equal(unused, form.rtbCard1I1.Text)
             Next

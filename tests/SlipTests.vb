@@ -73,6 +73,46 @@ Public Class SlipTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A corner of card 1 is called before card 2 wins with its own corners.
+    ''' </summary>
+    <Theory>
+    <InlineData("2 Corners", False)>
+    <InlineData("2 Corners", True)>
+    <InlineData("3 Corners", False)>
+    <InlineData("3 Corners", True)>
+    Sub ACornerOfOneCardIsNotPaintedByAnotherCardsWin(game As String, jackpot As Boolean)
+        Dim form = Open("Hostess: *** Starting New Game ***")
+        Try
+            LeftClick(form.lblRegisterCard1)
+            LeftClick(form.lblRegisterCard2)
+            form.ComboBoxBingoGame.Text = If(jackpot, "BlackOut", game)
+            form.ComboBoxJackpotGame.Text = If(jackpot, game, "(None)")
+            For Each square In {"1B1", "2O1", "2O5", "2B5"}
+                Raise(Box(form, "rtbCard" & square), "Click", EventArgs.Empty)
+            Next
+            Assert.Equal(Color.DodgerBlue, form.rtbCard2B5.BackColor)
+            Assert.NotEqual(Color.DodgerBlue, form.rtbCard2B1.BackColor)
+        Finally
+            form.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub ACornerThatWinsTheBingoAlsoWinsTheJackpot()
+        Dim form = Open("Hostess: *** Starting New Game ***")
+        Try
+            LeftClick(form.lblRegisterCard1)
+            form.ComboBoxBingoGame.Text = "1 Corner"
+            form.ComboBoxJackpotGame.Text = "2 Corners"
+            Raise(form.rtbCard1B1, "Click", EventArgs.Empty)
+            Raise(form.rtbCard1O5, "Click", EventArgs.Empty)
+            Assert.True(Field(form, "flagJackpot"))
+        Finally
+            form.Dispose()
+        End Try
+    End Sub
+
     <Theory>
     <InlineData(False)>
     <InlineData(True)>
