@@ -23,169 +23,169 @@ Partial Public Class Form1
 				' blocks. The list is created fresh for each card, so one card's blocks never
 				' count toward another's.
 				Dim jButtons As New ArrayList
-				' Mtn, Sce and Tco are the three consecutive row numbers of the current block,
-				' appended after the column letter. For example, card 4 with Mtn = 1 gives
-				' "rtbCard4B1". They start at rows 1 to 3 and move down together until Tco reaches
+				' combo1, combo2 and combo3 are the three consecutive row numbers of the current block,
+				' appended after the column letter. For example, card 4 with combo1 = 1 gives
+				' "rtbCard4B1". They start at rows 1 to 3 and move down together until combo3 reaches
 				' 5, so rows 1 to 5 must exist for each of B, I, N, G and O on every registered
 				' card.
-				Dim Mtn As Integer = 1
-				Dim Sce As Integer = 2
-				Dim Tco As Integer = 3
+				Dim combo1 As Integer = 1
+				Dim combo2 As Integer = 2
+				Dim combo3 As Integer = 3
 
 				' B I N on row 1
-				If Controls.Find("rtbCard" & i & "B" & Mtn, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "B" & Sce, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "B" & Tco, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & Mtn, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & Sce, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & Tco, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & Mtn, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & Sce, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & Tco, True)(0).BackColor = Color.DodgerBlue Then
+				If Controls.Find("rtbCard" & i & "B" & combo1, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "B" & combo2, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "B" & combo3, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & combo1, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & combo2, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & combo3, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & combo1, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & combo2, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & combo3, True)(0).BackColor = Color.DodgerBlue Then
 					' Nothing
-				ElseIf (Controls.Find("rtbCard" & i & "B" & Mtn, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "B" & Mtn, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "B" & Sce, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "B" & Sce, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "B" & Tco, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "B" & Tco, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & Mtn, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & Mtn, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & Sce, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & Sce, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & Tco, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & Tco, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & Mtn, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & Mtn, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & Sce, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & Sce, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & Tco, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & Tco, True)(0).BackColor = Color.DodgerBlue) Then
+				ElseIf (Controls.Find("rtbCard" & i & "B" & combo1, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "B" & combo1, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "B" & combo2, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "B" & combo2, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "B" & combo3, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "B" & combo3, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & combo1, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & combo1, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & combo2, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & combo2, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & combo3, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & combo3, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & combo1, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & combo1, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & combo2, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & combo2, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & combo3, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & combo3, True)(0).BackColor = Color.DodgerBlue) Then
 					' A block whose nine squares are all already DodgerBlue is caught by the empty
 					' branch above, so a block highlighted earlier does not win again. Any mix of
 					' Red and DodgerBlue does qualify, including a block that shares squares with
 					' an earlier highlighted block. VB And and Or do not short-circuit, so every
 					' Find in both conditions runs, and every named control must exist even after
 					' an earlier test has failed.
-					jButtons.Add(Controls.Find("rtbCard" & i & "B" & Mtn, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "B" & Sce, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "B" & Tco, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "I" & Mtn, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "I" & Sce, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "I" & Tco, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "N" & Mtn, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "N" & Sce, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "N" & Tco, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "B" & combo1, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "B" & combo2, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "B" & combo3, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "I" & combo1, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "I" & combo2, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "I" & combo3, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "N" & combo1, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "N" & combo2, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "N" & combo3, True)(0))
 				End If
 
 				' I N G on row 1
-				If Controls.Find("rtbCard" & i & "I" & Mtn, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & Sce, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & Tco, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & Mtn, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & Sce, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & Tco, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & Mtn, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & Sce, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & Tco, True)(0).BackColor = Color.DodgerBlue Then
+				If Controls.Find("rtbCard" & i & "I" & combo1, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & combo2, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & combo3, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & combo1, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & combo2, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & combo3, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & combo1, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & combo2, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & combo3, True)(0).BackColor = Color.DodgerBlue Then
 					' Nothing
-				ElseIf (Controls.Find("rtbCard" & i & "I" & Mtn, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & Mtn, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & Sce, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & Sce, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & Tco, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & Tco, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & Mtn, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & Mtn, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & Sce, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & Sce, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & Tco, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & Tco, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & Mtn, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & Mtn, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & Sce, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & Sce, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & Tco, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & Tco, True)(0).BackColor = Color.DodgerBlue) Then
-					jButtons.Add(Controls.Find("rtbCard" & i & "I" & Mtn, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "I" & Sce, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "I" & Tco, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "N" & Mtn, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "N" & Sce, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "N" & Tco, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "G" & Mtn, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "G" & Sce, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "G" & Tco, True)(0))
+				ElseIf (Controls.Find("rtbCard" & i & "I" & combo1, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & combo1, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & combo2, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & combo2, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & combo3, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & combo3, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & combo1, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & combo1, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & combo2, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & combo2, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & combo3, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & combo3, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & combo1, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & combo1, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & combo2, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & combo2, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & combo3, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & combo3, True)(0).BackColor = Color.DodgerBlue) Then
+					jButtons.Add(Controls.Find("rtbCard" & i & "I" & combo1, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "I" & combo2, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "I" & combo3, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "N" & combo1, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "N" & combo2, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "N" & combo3, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "G" & combo1, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "G" & combo2, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "G" & combo3, True)(0))
 				End If
 
 				' N G O on row 1
-				If Controls.Find("rtbCard" & i & "N" & Mtn, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & Sce, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & Tco, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & Mtn, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & Sce, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & Tco, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "O" & Mtn, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "O" & Sce, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "O" & Tco, True)(0).BackColor = Color.DodgerBlue Then
+				If Controls.Find("rtbCard" & i & "N" & combo1, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & combo2, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & combo3, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & combo1, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & combo2, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & combo3, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "O" & combo1, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "O" & combo2, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "O" & combo3, True)(0).BackColor = Color.DodgerBlue Then
 					' Nothing
-				ElseIf (Controls.Find("rtbCard" & i & "N" & Mtn, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & Mtn, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & Sce, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & Sce, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & Tco, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & Tco, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & Mtn, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & Mtn, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & Sce, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & Sce, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & Tco, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & Tco, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "O" & Mtn, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "O" & Mtn, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "O" & Sce, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "O" & Sce, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "O" & Tco, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "O" & Tco, True)(0).BackColor = Color.DodgerBlue) Then
+				ElseIf (Controls.Find("rtbCard" & i & "N" & combo1, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & combo1, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & combo2, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & combo2, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & combo3, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & combo3, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & combo1, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & combo1, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & combo2, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & combo2, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & combo3, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & combo3, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "O" & combo1, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "O" & combo1, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "O" & combo2, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "O" & combo2, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "O" & combo3, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "O" & combo3, True)(0).BackColor = Color.DodgerBlue) Then
 					' The N column overlaps both earlier blocks in this row band, so a marked N
 					' column can make up to three blocks qualify at once.
-					jButtons.Add(Controls.Find("rtbCard" & i & "N" & Mtn, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "N" & Sce, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "N" & Tco, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "G" & Mtn, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "G" & Sce, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "G" & Tco, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "O" & Mtn, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "O" & Sce, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "O" & Tco, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "N" & combo1, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "N" & combo2, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "N" & combo3, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "G" & combo1, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "G" & combo2, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "G" & combo3, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "O" & combo1, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "O" & combo2, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "O" & combo3, True)(0))
 				End If
 
 
 				' Moves the block down one row, from rows 1 to 3 to rows 2 to 4. The "row 2"
 				' comments below mean the block that starts at row 2.
-				Mtn += 1
-				Sce += 1
-				Tco += 1
+				combo1 += 1
+				combo2 += 1
+				combo3 += 1
 
 				' B I N on row 2
-				If Controls.Find("rtbCard" & i & "B" & Mtn, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "B" & Sce, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "B" & Tco, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & Mtn, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & Sce, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & Tco, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & Mtn, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & Sce, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & Tco, True)(0).BackColor = Color.DodgerBlue Then
+				If Controls.Find("rtbCard" & i & "B" & combo1, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "B" & combo2, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "B" & combo3, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & combo1, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & combo2, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & combo3, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & combo1, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & combo2, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & combo3, True)(0).BackColor = Color.DodgerBlue Then
 					' Nothing
-				ElseIf (Controls.Find("rtbCard" & i & "B" & Mtn, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "B" & Mtn, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "B" & Sce, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "B" & Sce, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "B" & Tco, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "B" & Tco, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & Mtn, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & Mtn, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & Sce, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & Sce, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & Tco, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & Tco, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & Mtn, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & Mtn, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & Sce, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & Sce, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & Tco, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & Tco, True)(0).BackColor = Color.DodgerBlue) Then
-					jButtons.Add(Controls.Find("rtbCard" & i & "B" & Mtn, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "B" & Sce, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "B" & Tco, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "I" & Mtn, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "I" & Sce, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "I" & Tco, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "N" & Mtn, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "N" & Sce, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "N" & Tco, True)(0))
+				ElseIf (Controls.Find("rtbCard" & i & "B" & combo1, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "B" & combo1, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "B" & combo2, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "B" & combo2, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "B" & combo3, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "B" & combo3, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & combo1, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & combo1, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & combo2, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & combo2, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & combo3, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & combo3, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & combo1, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & combo1, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & combo2, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & combo2, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & combo3, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & combo3, True)(0).BackColor = Color.DodgerBlue) Then
+					jButtons.Add(Controls.Find("rtbCard" & i & "B" & combo1, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "B" & combo2, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "B" & combo3, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "I" & combo1, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "I" & combo2, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "I" & combo3, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "N" & combo1, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "N" & combo2, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "N" & combo3, True)(0))
 				End If
 
 				' I N G on row 2
-				If Controls.Find("rtbCard" & i & "I" & Mtn, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & Sce, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & Tco, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & Mtn, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & Sce, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & Tco, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & Mtn, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & Sce, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & Tco, True)(0).BackColor = Color.DodgerBlue Then
+				If Controls.Find("rtbCard" & i & "I" & combo1, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & combo2, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & combo3, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & combo1, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & combo2, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & combo3, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & combo1, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & combo2, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & combo3, True)(0).BackColor = Color.DodgerBlue Then
 					' Nothing
-				ElseIf (Controls.Find("rtbCard" & i & "I" & Mtn, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & Mtn, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & Sce, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & Sce, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & Tco, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & Tco, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & Mtn, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & Mtn, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & Sce, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & Sce, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & Tco, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & Tco, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & Mtn, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & Mtn, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & Sce, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & Sce, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & Tco, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & Tco, True)(0).BackColor = Color.DodgerBlue) Then
-					jButtons.Add(Controls.Find("rtbCard" & i & "I" & Mtn, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "I" & Sce, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "I" & Tco, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "N" & Mtn, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "N" & Sce, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "N" & Tco, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "G" & Mtn, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "G" & Sce, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "G" & Tco, True)(0))
+				ElseIf (Controls.Find("rtbCard" & i & "I" & combo1, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & combo1, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & combo2, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & combo2, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & combo3, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & combo3, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & combo1, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & combo1, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & combo2, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & combo2, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & combo3, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & combo3, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & combo1, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & combo1, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & combo2, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & combo2, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & combo3, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & combo3, True)(0).BackColor = Color.DodgerBlue) Then
+					jButtons.Add(Controls.Find("rtbCard" & i & "I" & combo1, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "I" & combo2, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "I" & combo3, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "N" & combo1, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "N" & combo2, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "N" & combo3, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "G" & combo1, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "G" & combo2, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "G" & combo3, True)(0))
 				End If
 
 				' N G O on row 2
-				If Controls.Find("rtbCard" & i & "N" & Mtn, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & Sce, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & Tco, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & Mtn, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & Sce, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & Tco, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "O" & Mtn, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "O" & Sce, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "O" & Tco, True)(0).BackColor = Color.DodgerBlue Then
+				If Controls.Find("rtbCard" & i & "N" & combo1, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & combo2, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & combo3, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & combo1, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & combo2, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & combo3, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "O" & combo1, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "O" & combo2, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "O" & combo3, True)(0).BackColor = Color.DodgerBlue Then
 					' Nothing
-				ElseIf (Controls.Find("rtbCard" & i & "N" & Mtn, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & Mtn, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & Sce, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & Sce, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & Tco, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & Tco, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & Mtn, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & Mtn, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & Sce, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & Sce, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & Tco, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & Tco, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "O" & Mtn, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "O" & Mtn, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "O" & Sce, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "O" & Sce, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "O" & Tco, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "O" & Tco, True)(0).BackColor = Color.DodgerBlue) Then
-					jButtons.Add(Controls.Find("rtbCard" & i & "N" & Mtn, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "N" & Sce, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "N" & Tco, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "G" & Mtn, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "G" & Sce, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "G" & Tco, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "O" & Mtn, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "O" & Sce, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "O" & Tco, True)(0))
+				ElseIf (Controls.Find("rtbCard" & i & "N" & combo1, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & combo1, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & combo2, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & combo2, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & combo3, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & combo3, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & combo1, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & combo1, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & combo2, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & combo2, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & combo3, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & combo3, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "O" & combo1, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "O" & combo1, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "O" & combo2, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "O" & combo2, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "O" & combo3, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "O" & combo3, True)(0).BackColor = Color.DodgerBlue) Then
+					jButtons.Add(Controls.Find("rtbCard" & i & "N" & combo1, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "N" & combo2, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "N" & combo3, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "G" & combo1, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "G" & combo2, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "G" & combo3, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "O" & combo1, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "O" & combo2, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "O" & combo3, True)(0))
 				End If
 
 				' Moves the block to rows 3 to 5, the last band. Another shift would name row 6
 				' squares.
-				Mtn += 1
-				Sce += 1
-				Tco += 1
+				combo1 += 1
+				combo2 += 1
+				combo3 += 1
 
 				' B I N on row 3
-				If Controls.Find("rtbCard" & i & "B" & Mtn, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "B" & Sce, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "B" & Tco, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & Mtn, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & Sce, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & Tco, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & Mtn, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & Sce, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & Tco, True)(0).BackColor = Color.DodgerBlue Then
+				If Controls.Find("rtbCard" & i & "B" & combo1, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "B" & combo2, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "B" & combo3, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & combo1, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & combo2, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & combo3, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & combo1, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & combo2, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & combo3, True)(0).BackColor = Color.DodgerBlue Then
 					' Nothing
-				ElseIf (Controls.Find("rtbCard" & i & "B" & Mtn, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "B" & Mtn, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "B" & Sce, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "B" & Sce, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "B" & Tco, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "B" & Tco, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & Mtn, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & Mtn, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & Sce, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & Sce, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & Tco, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & Tco, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & Mtn, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & Mtn, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & Sce, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & Sce, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & Tco, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & Tco, True)(0).BackColor = Color.DodgerBlue) Then
-					jButtons.Add(Controls.Find("rtbCard" & i & "B" & Mtn, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "B" & Sce, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "B" & Tco, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "I" & Mtn, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "I" & Sce, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "I" & Tco, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "N" & Mtn, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "N" & Sce, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "N" & Tco, True)(0))
+				ElseIf (Controls.Find("rtbCard" & i & "B" & combo1, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "B" & combo1, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "B" & combo2, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "B" & combo2, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "B" & combo3, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "B" & combo3, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & combo1, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & combo1, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & combo2, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & combo2, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & combo3, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & combo3, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & combo1, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & combo1, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & combo2, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & combo2, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & combo3, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & combo3, True)(0).BackColor = Color.DodgerBlue) Then
+					jButtons.Add(Controls.Find("rtbCard" & i & "B" & combo1, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "B" & combo2, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "B" & combo3, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "I" & combo1, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "I" & combo2, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "I" & combo3, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "N" & combo1, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "N" & combo2, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "N" & combo3, True)(0))
 				End If
 
 				' I N G on row 3
-				If Controls.Find("rtbCard" & i & "I" & Mtn, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & Sce, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & Tco, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & Mtn, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & Sce, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & Tco, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & Mtn, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & Sce, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & Tco, True)(0).BackColor = Color.DodgerBlue Then
+				If Controls.Find("rtbCard" & i & "I" & combo1, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & combo2, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "I" & combo3, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & combo1, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & combo2, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & combo3, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & combo1, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & combo2, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & combo3, True)(0).BackColor = Color.DodgerBlue Then
 					' Nothing
-				ElseIf (Controls.Find("rtbCard" & i & "I" & Mtn, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & Mtn, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & Sce, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & Sce, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & Tco, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & Tco, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & Mtn, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & Mtn, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & Sce, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & Sce, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & Tco, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & Tco, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & Mtn, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & Mtn, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & Sce, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & Sce, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & Tco, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & Tco, True)(0).BackColor = Color.DodgerBlue) Then
-					jButtons.Add(Controls.Find("rtbCard" & i & "I" & Mtn, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "I" & Sce, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "I" & Tco, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "N" & Mtn, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "N" & Sce, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "N" & Tco, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "G" & Mtn, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "G" & Sce, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "G" & Tco, True)(0))
+				ElseIf (Controls.Find("rtbCard" & i & "I" & combo1, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & combo1, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & combo2, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & combo2, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "I" & combo3, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "I" & combo3, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & combo1, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & combo1, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & combo2, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & combo2, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & combo3, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & combo3, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & combo1, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & combo1, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & combo2, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & combo2, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & combo3, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & combo3, True)(0).BackColor = Color.DodgerBlue) Then
+					jButtons.Add(Controls.Find("rtbCard" & i & "I" & combo1, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "I" & combo2, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "I" & combo3, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "N" & combo1, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "N" & combo2, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "N" & combo3, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "G" & combo1, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "G" & combo2, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "G" & combo3, True)(0))
 				End If
 
 				' N G O on row 3
-				If Controls.Find("rtbCard" & i & "N" & Mtn, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & Sce, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & Tco, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & Mtn, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & Sce, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & Tco, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "O" & Mtn, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "O" & Sce, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "O" & Tco, True)(0).BackColor = Color.DodgerBlue Then
+				If Controls.Find("rtbCard" & i & "N" & combo1, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & combo2, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "N" & combo3, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & combo1, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & combo2, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "G" & combo3, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "O" & combo1, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "O" & combo2, True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & i & "O" & combo3, True)(0).BackColor = Color.DodgerBlue Then
 					' Nothing
-				ElseIf (Controls.Find("rtbCard" & i & "N" & Mtn, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & Mtn, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & Sce, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & Sce, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & Tco, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & Tco, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & Mtn, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & Mtn, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & Sce, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & Sce, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & Tco, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & Tco, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "O" & Mtn, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "O" & Mtn, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "O" & Sce, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "O" & Sce, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "O" & Tco, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "O" & Tco, True)(0).BackColor = Color.DodgerBlue) Then
-					jButtons.Add(Controls.Find("rtbCard" & i & "N" & Mtn, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "N" & Sce, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "N" & Tco, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "G" & Mtn, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "G" & Sce, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "G" & Tco, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "O" & Mtn, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "O" & Sce, True)(0))
-					jButtons.Add(Controls.Find("rtbCard" & i & "O" & Tco, True)(0))
+				ElseIf (Controls.Find("rtbCard" & i & "N" & combo1, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & combo1, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & combo2, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & combo2, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "N" & combo3, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "N" & combo3, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & combo1, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & combo1, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & combo2, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & combo2, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "G" & combo3, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "G" & combo3, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "O" & combo1, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "O" & combo1, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "O" & combo2, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "O" & combo2, True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & i & "O" & combo3, True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & i & "O" & combo3, True)(0).BackColor = Color.DodgerBlue) Then
+					jButtons.Add(Controls.Find("rtbCard" & i & "N" & combo1, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "N" & combo2, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "N" & combo3, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "G" & combo1, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "G" & combo2, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "G" & combo3, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "O" & combo1, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "O" & combo2, True)(0))
+					jButtons.Add(Controls.Find("rtbCard" & i & "O" & combo3, True)(0))
 				End If
 
 
