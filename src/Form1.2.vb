@@ -90,7 +90,7 @@ Partial Public Class Form1
     Dim strTwo As New ArrayList()
     Dim strThree As New ArrayList()
     Dim oneDiagonalArr As New ArrayList()
-    Dim eigtheenSpotArr As New ArrayList()
+    Dim eighteenSpotArr As New ArrayList()
     Dim twoLineArr As New ArrayList()
     Dim threeLineArr As New ArrayList()
     Dim innerArr As New ArrayList()

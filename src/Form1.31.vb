@@ -22,12 +22,12 @@ Partial Public Class Form1
                 Dim numberOfHorizontalLines As Integer = 0 ' the count if bing happend 
                 ' Collects the squares of every qualifying row on this card, at most 25, and is
                 ' highlighted only if the card wins.
-                Dim arrListOofRichTextBoxesOnBingo As New ArrayList 'declare another arraylist
+                Dim arrListOfRichTextBoxesOnBingo As New ArrayList 'declare another arraylist
 
 
 
                 numberOfHorizontalLines = 0
-                arrListOofRichTextBoxesOnBingo = New ArrayList()
+                arrListOfRichTextBoxesOnBingo = New ArrayList()
 
 
                 ' checking all possibles of 3 bingo cases 
@@ -58,7 +58,7 @@ Partial Public Class Form1
                     ' bingoArr sets the order squares are added.
                     For Each col As String In bingoArr
 
-                        arrListOofRichTextBoxesOnBingo.Add( _
+                        arrListOfRichTextBoxesOnBingo.Add( _
                         Me.Controls.Find("rtbCard" & cardIndex & col & "1", True)(0))
                     Next
                 End If
@@ -88,7 +88,7 @@ Partial Public Class Form1
 
 
                     For Each col As String In bingoArr
-                        arrListOofRichTextBoxesOnBingo.Add( _
+                        arrListOfRichTextBoxesOnBingo.Add( _
                         Me.Controls.Find("rtbCard" & cardIndex & col & "2", True)(0))
                     Next
                 End If
@@ -117,7 +117,7 @@ Partial Public Class Form1
                     numberOfHorizontalLines = numberOfHorizontalLines + 1
 
                     For Each col As String In bingoArr
-                        arrListOofRichTextBoxesOnBingo.Add( _
+                        arrListOfRichTextBoxesOnBingo.Add( _
                         Me.Controls.Find("rtbCard" & cardIndex & col & "3", True)(0))
                     Next
                 End If
@@ -143,7 +143,7 @@ Partial Public Class Form1
                     numberOfHorizontalLines = numberOfHorizontalLines + 1
 
                     For Each col As String In bingoArr
-                        arrListOofRichTextBoxesOnBingo.Add( _
+                        arrListOfRichTextBoxesOnBingo.Add( _
                         Me.Controls.Find("rtbCard" & cardIndex & col & "4", True)(0))
                     Next
                 End If
@@ -171,7 +171,7 @@ Partial Public Class Form1
 
 
                     For Each col As String In bingoArr
-                        arrListOofRichTextBoxesOnBingo.Add( _
+                        arrListOfRichTextBoxesOnBingo.Add( _
                         Me.Controls.Find("rtbCard" & cardIndex & col & "5", True)(0))
                     Next
                 End If
@@ -181,7 +181,7 @@ Partial Public Class Form1
                 If numberOfHorizontalLines = 3 Then
                     ' Find returns Control, so every collected square must be a RichTextBox or the
                     ' loop cast throws.
-                    For Each rtb As RichTextBox In arrListOofRichTextBoxesOnBingo
+                    For Each rtb As RichTextBox In arrListOfRichTextBoxesOnBingo
 
                         ' Turning the winning rows blue makes later checks treat them as all blue
                         ' and skip them, so the same rows cannot win twice.

@@ -77,7 +77,7 @@ Partial Public Class Form1
         strThree.Clear()
         strTwo.Clear()
         oneDiagonalArr.Clear()
-        eigtheenSpotArr.Clear()
+        eighteenSpotArr.Clear()
         innerArr.Clear()
         outsideArr.Clear()
     End Sub
@@ -132,7 +132,7 @@ Partial Public Class Form1
         strThree.Clear()
         strTwo.Clear()
         oneDiagonalArr.Clear()
-        eigtheenSpotArr.Clear()
+        eighteenSpotArr.Clear()
         innerArr.Clear()
         outsideArr.Clear()
     End Sub
@@ -186,7 +186,7 @@ Partial Public Class Form1
                 ComboBoxJackpotGame.SelectedIndex = 0
                 strTwo.Clear()
                 strThree.Clear()
-                eigtheenSpotArr.Clear()
+                eighteenSpotArr.Clear()
                 twoLineArr.Clear()
                 threeLineArr.Clear()
                 innerArr.Clear()
@@ -258,7 +258,7 @@ Partial Public Class Form1
                 ComboBoxJackpotGame.SelectedIndex = 0
                 strTwo.Clear()
                 strThree.Clear()
-                eigtheenSpotArr.Clear()
+                eighteenSpotArr.Clear()
                 twoLineArr.Clear()
                 threeLineArr.Clear()
                 innerArr.Clear()
@@ -353,7 +353,7 @@ Partial Public Class Form1
                 ComboBoxJackpotGame.SelectedIndex = 0
                 strTwo.Clear()
                 strThree.Clear()
-                eigtheenSpotArr.Clear()
+                eighteenSpotArr.Clear()
                 twoLineArr.Clear()
                 threeLineArr.Clear()
                 innerArr.Clear()
@@ -415,7 +415,7 @@ Partial Public Class Form1
                 ComboBoxJackpotGame.SelectedIndex = 0
                 strTwo.Clear()
                 strThree.Clear()
-                eigtheenSpotArr.Clear()
+                eighteenSpotArr.Clear()
                 twoLineArr.Clear()
                 threeLineArr.Clear()
                 innerArr.Clear()
@@ -482,7 +482,7 @@ Partial Public Class Form1
                 ComboBoxJackpotGame.SelectedIndex = 0
                 strTwo.Clear()
                 strThree.Clear()
-                eigtheenSpotArr.Clear()
+                eighteenSpotArr.Clear()
                 twoLineArr.Clear()
                 threeLineArr.Clear()
                 innerArr.Clear()

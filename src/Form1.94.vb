@@ -72,7 +72,7 @@ Partial Public Class Form1
                 ' drops the win-pattern progress gathered for every other card.
                 strTwo.Clear()
                 strThree.Clear()
-                eigtheenSpotArr.Clear()
+                eighteenSpotArr.Clear()
                 twoLineArr.Clear()
                 threeLineArr.Clear()
                 innerArr.Clear()
@@ -181,7 +181,7 @@ Partial Public Class Form1
                 ' card 3.
                 strTwo.Clear()
                 strThree.Clear()
-                eigtheenSpotArr.Clear()
+                eighteenSpotArr.Clear()
                 twoLineArr.Clear()
                 threeLineArr.Clear()
                 innerArr.Clear()
@@ -270,7 +270,7 @@ Partial Public Class Form1
 
                 strTwo.Clear()
                 strThree.Clear()
-                eigtheenSpotArr.Clear()
+                eighteenSpotArr.Clear()
                 twoLineArr.Clear()
                 threeLineArr.Clear()
                 innerArr.Clear()
@@ -363,7 +363,7 @@ Partial Public Class Form1
 
                 strTwo.Clear()
                 strThree.Clear()
-                eigtheenSpotArr.Clear()
+                eighteenSpotArr.Clear()
                 twoLineArr.Clear()
                 threeLineArr.Clear()
                 innerArr.Clear()
@@ -453,7 +453,7 @@ Partial Public Class Form1
 
                 strTwo.Clear()
                 strThree.Clear()
-                eigtheenSpotArr.Clear()
+                eighteenSpotArr.Clear()
                 twoLineArr.Clear()
                 threeLineArr.Clear()
                 innerArr.Clear()
@@ -549,7 +549,7 @@ Partial Public Class Form1
 
                 strTwo.Clear()
                 strThree.Clear()
-                eigtheenSpotArr.Clear()
+                eighteenSpotArr.Clear()
                 twoLineArr.Clear()
                 threeLineArr.Clear()
                 innerArr.Clear()

@@ -58,7 +58,7 @@ Partial Public Class Form1
                 ' for every card.
                 strTwo.Clear()
                 strThree.Clear()
-                eigtheenSpotArr.Clear()
+                eighteenSpotArr.Clear()
                 twoLineArr.Clear()
                 threeLineArr.Clear()
                 innerArr.Clear()
@@ -152,7 +152,7 @@ Partial Public Class Form1
                 ' The shared pattern lists are emptied for all cards.
                 strTwo.Clear()
                 strThree.Clear()
-                eigtheenSpotArr.Clear()
+                eighteenSpotArr.Clear()
                 twoLineArr.Clear()
                 threeLineArr.Clear()
                 innerArr.Clear()
@@ -229,7 +229,7 @@ Partial Public Class Form1
                 ComboBoxJackpotGame.SelectedIndex = 0
                 strTwo.Clear()
                 strThree.Clear()
-                eigtheenSpotArr.Clear()
+                eighteenSpotArr.Clear()
                 twoLineArr.Clear()
                 threeLineArr.Clear()
                 innerArr.Clear()
@@ -312,7 +312,7 @@ Partial Public Class Form1
                 ComboBoxJackpotGame.SelectedIndex = 0
                 strTwo.Clear()
                 strThree.Clear()
-                eigtheenSpotArr.Clear()
+                eighteenSpotArr.Clear()
                 twoLineArr.Clear()
                 threeLineArr.Clear()
                 innerArr.Clear()
@@ -389,7 +389,7 @@ Partial Public Class Form1
                 ComboBoxJackpotGame.SelectedIndex = 0
                 strTwo.Clear()
                 strThree.Clear()
-                eigtheenSpotArr.Clear()
+                eighteenSpotArr.Clear()
                 twoLineArr.Clear()
                 threeLineArr.Clear()
                 innerArr.Clear()
@@ -471,7 +471,7 @@ Partial Public Class Form1
                 ComboBoxJackpotGame.SelectedIndex = 0
                 strTwo.Clear()
                 strThree.Clear()
-                eigtheenSpotArr.Clear()
+                eighteenSpotArr.Clear()
                 twoLineArr.Clear()
                 threeLineArr.Clear()
                 innerArr.Clear()

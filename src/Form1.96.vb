@@ -53,7 +53,7 @@ Partial Public Class Form1
                 ' empties them for all cards.
                 strTwo.Clear()
                 strThree.Clear()
-                eigtheenSpotArr.Clear()
+                eighteenSpotArr.Clear()
                 twoLineArr.Clear()
                 threeLineArr.Clear()
                 innerArr.Clear()
@@ -136,7 +136,7 @@ Partial Public Class Form1
                 ComboBoxJackpotGame.SelectedIndex = 0
                 strTwo.Clear()
                 strThree.Clear()
-                eigtheenSpotArr.Clear()
+                eighteenSpotArr.Clear()
                 twoLineArr.Clear()
                 threeLineArr.Clear()
                 innerArr.Clear()
@@ -204,7 +204,7 @@ Partial Public Class Form1
                 ComboBoxJackpotGame.SelectedIndex = 0
                 strTwo.Clear()
                 strThree.Clear()
-                eigtheenSpotArr.Clear()
+                eighteenSpotArr.Clear()
                 twoLineArr.Clear()
                 threeLineArr.Clear()
                 innerArr.Clear()
@@ -274,7 +274,7 @@ Partial Public Class Form1
                 ComboBoxJackpotGame.SelectedIndex = 0
                 strTwo.Clear()
                 strThree.Clear()
-                eigtheenSpotArr.Clear()
+                eighteenSpotArr.Clear()
                 twoLineArr.Clear()
                 threeLineArr.Clear()
                 innerArr.Clear()
@@ -341,7 +341,7 @@ Partial Public Class Form1
                 ComboBoxJackpotGame.SelectedIndex = 0
                 strTwo.Clear()
                 strThree.Clear()
-                eigtheenSpotArr.Clear()
+                eighteenSpotArr.Clear()
                 twoLineArr.Clear()
                 threeLineArr.Clear()
                 innerArr.Clear()
