@@ -13,21 +13,21 @@ Partial Public Class Form1
         For a As Integer = 1 To 10
             If Me.Controls.Find("lblRegisterCard" & a, True)(0).Text = "Card Registered" Then
                 Dim counter As Integer = 0
-                For Each form As Object In bingoArr
+                For Each letter As Object In bingoArr
                     For s As Integer = 1 To 5
                         ' VB's Or evaluates both sides, so each cell is looked up twice whatever
                         ' its colour.
-                        If Me.Controls.Find("rtbCard" & a & form & s.ToString, True)(0).BackColor = Color.Red Or Me.Controls.Find("rtbCard" & a & form & s.ToString, True)(0).BackColor = Color.DodgerBlue Then
+                        If Me.Controls.Find("rtbCard" & a & letter & s.ToString, True)(0).BackColor = Color.Red Or Me.Controls.Find("rtbCard" & a & letter & s.ToString, True)(0).BackColor = Color.DodgerBlue Then
                             counter += 1
                         End If
                     Next
                 Next
                 If counter = 18 Then
-                    For Each form As Object In bingoArr
+                    For Each letter As Object In bingoArr
                         For s As Integer = 1 To 5
-                            If Me.Controls.Find("rtbCard" & a & form & s.ToString, True)(0).BackColor = Color.Red Then
+                            If Me.Controls.Find("rtbCard" & a & letter & s.ToString, True)(0).BackColor = Color.Red Then
                                 ' Repainting red cells blue makes them count as part of a win.
-                                Me.Controls.Find("rtbCard" & a & form & s.ToString, True)(0).BackColor = Color.DodgerBlue
+                                Me.Controls.Find("rtbCard" & a & letter & s.ToString, True)(0).BackColor = Color.DodgerBlue
                             End If
                         Next
                     Next
@@ -47,18 +47,18 @@ Partial Public Class Form1
         For a As Integer = 1 To 10
             If Me.Controls.Find("lblRegisterCard" & a, True)(0).Text = "Card Registered" Then
                 Dim counter As Integer = 0
-                For Each form As Object In bingoArr
+                For Each letter As Object In bingoArr
                     For s As Integer = 1 To 5
-                        If Me.Controls.Find("rtbCard" & a & form & s.ToString, True)(0).BackColor = Color.Red Or Me.Controls.Find("rtbCard" & a & form & s.ToString, True)(0).BackColor = Color.DodgerBlue Then
+                        If Me.Controls.Find("rtbCard" & a & letter & s.ToString, True)(0).BackColor = Color.Red Or Me.Controls.Find("rtbCard" & a & letter & s.ToString, True)(0).BackColor = Color.DodgerBlue Then
                             counter += 1
                         End If
                     Next
                 Next
                 If counter = 18 Then
-                    For Each form As Object In bingoArr
+                    For Each letter As Object In bingoArr
                         For s As Integer = 1 To 5
-                            If Me.Controls.Find("rtbCard" & a & form & s.ToString, True)(0).BackColor = Color.Red Then
-                                Me.Controls.Find("rtbCard" & a & form & s.ToString, True)(0).BackColor = Color.DodgerBlue
+                            If Me.Controls.Find("rtbCard" & a & letter & s.ToString, True)(0).BackColor = Color.Red Then
+                                Me.Controls.Find("rtbCard" & a & letter & s.ToString, True)(0).BackColor = Color.DodgerBlue
                             End If
                         Next
                     Next
@@ -81,19 +81,19 @@ Partial Public Class Form1
             ' Each card starts with an empty list, so no other card's squares are painted.
             twoLineArr.Clear()
             If Me.Controls.Find("lblRegisterCard" & a, True)(0).Text = "Card Registered" Then
-                For Each form As Object In bingoArr
+                For Each letter As Object In bingoArr
                     ' A line that is already all blue is skipped, so a line from an earlier win
                     ' does not count again.
-                    If Me.Controls.Find("rtbCard" & a & form & "1", True)(0).BackColor = Color.DodgerBlue And Me.Controls.Find("rtbCard" & a & form & "2", True)(0).BackColor = Color.DodgerBlue And Me.Controls.Find("rtbCard" & a & form & "3", True)(0).BackColor = Color.DodgerBlue And Me.Controls.Find("rtbCard" & a & form & "4", True)(0).BackColor = Color.DodgerBlue And Me.Controls.Find("rtbCard" & a & form & "5", True)(0).BackColor = Color.DodgerBlue Then
+                    If Me.Controls.Find("rtbCard" & a & letter & "1", True)(0).BackColor = Color.DodgerBlue And Me.Controls.Find("rtbCard" & a & letter & "2", True)(0).BackColor = Color.DodgerBlue And Me.Controls.Find("rtbCard" & a & letter & "3", True)(0).BackColor = Color.DodgerBlue And Me.Controls.Find("rtbCard" & a & letter & "4", True)(0).BackColor = Color.DodgerBlue And Me.Controls.Find("rtbCard" & a & letter & "5", True)(0).BackColor = Color.DodgerBlue Then
 
-                    ElseIf (Me.Controls.Find("rtbCard" & a & form & "1", True)(0).BackColor = Color.Red Or Me.Controls.Find("rtbCard" & a & form & "1", True)(0).BackColor = Color.DodgerBlue) And (Me.Controls.Find("rtbCard" & a & form & "2", True)(0).BackColor = Color.Red Or Me.Controls.Find("rtbCard" & a & form & "2", True)(0).BackColor = Color.DodgerBlue) And (Me.Controls.Find("rtbCard" & a & form & "3", True)(0).BackColor = Color.Red Or Me.Controls.Find("rtbCard" & a & form & "3", True)(0).BackColor = Color.DodgerBlue) And (Me.Controls.Find("rtbCard" & a & form & "4", True)(0).BackColor = Color.Red Or Me.Controls.Find("rtbCard" & a & form & "4", True)(0).BackColor = Color.DodgerBlue) And (Me.Controls.Find("rtbCard" & a & form & "5", True)(0).BackColor = Color.Red Or Me.Controls.Find("rtbCard" & a & form & "5", True)(0).BackColor = Color.DodgerBlue) Then
+                    ElseIf (Me.Controls.Find("rtbCard" & a & letter & "1", True)(0).BackColor = Color.Red Or Me.Controls.Find("rtbCard" & a & letter & "1", True)(0).BackColor = Color.DodgerBlue) And (Me.Controls.Find("rtbCard" & a & letter & "2", True)(0).BackColor = Color.Red Or Me.Controls.Find("rtbCard" & a & letter & "2", True)(0).BackColor = Color.DodgerBlue) And (Me.Controls.Find("rtbCard" & a & letter & "3", True)(0).BackColor = Color.Red Or Me.Controls.Find("rtbCard" & a & letter & "3", True)(0).BackColor = Color.DodgerBlue) And (Me.Controls.Find("rtbCard" & a & letter & "4", True)(0).BackColor = Color.Red Or Me.Controls.Find("rtbCard" & a & letter & "4", True)(0).BackColor = Color.DodgerBlue) And (Me.Controls.Find("rtbCard" & a & letter & "5", True)(0).BackColor = Color.Red Or Me.Controls.Find("rtbCard" & a & letter & "5", True)(0).BackColor = Color.DodgerBlue) Then
                         ' A line needs every cell red or blue, with at least one red, to be
                         ' counted.
-                        twoLineArr.Add(Me.Controls.Find("rtbCard" & a & form & "1", True)(0))
-                        twoLineArr.Add(Me.Controls.Find("rtbCard" & a & form & "2", True)(0))
-                        twoLineArr.Add(Me.Controls.Find("rtbCard" & a & form & "3", True)(0))
-                        twoLineArr.Add(Me.Controls.Find("rtbCard" & a & form & "4", True)(0))
-                        twoLineArr.Add(Me.Controls.Find("rtbCard" & a & form & "5", True)(0))
+                        twoLineArr.Add(Me.Controls.Find("rtbCard" & a & letter & "1", True)(0))
+                        twoLineArr.Add(Me.Controls.Find("rtbCard" & a & letter & "2", True)(0))
+                        twoLineArr.Add(Me.Controls.Find("rtbCard" & a & letter & "3", True)(0))
+                        twoLineArr.Add(Me.Controls.Find("rtbCard" & a & letter & "4", True)(0))
+                        twoLineArr.Add(Me.Controls.Find("rtbCard" & a & letter & "5", True)(0))
                         counter += 1
                     End If
                 Next
