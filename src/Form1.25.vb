@@ -7,8 +7,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub TwoHorizontalLines()
         Dim countBingo As Integer = 1
-        Dim flag As Integer
-        Dim flagCount As ArrayList
+        Dim rowCount As Integer
+        Dim rowCells As ArrayList
 
         Do Until countBingo > 10
             ' Unregistered cards are skipped entirely, so none of their cells are looked up.
@@ -17,13 +17,13 @@ Partial Public Class Form1
                 Dim rtb As RichTextBox
 
                 ' Reset for each card so that rows found on one card never count toward another.
-                flag = 0
-                flagCount = New ArrayList
+                rowCount = 0
+                rowCells = New ArrayList
 
                 'checker 1
                 '------------------------------
-                flagCount = New ArrayList
-                flag = 0
+                rowCells = New ArrayList
+                rowCount = 0
 
                 ' A row whose five cells are all DodgerBlue was already won and is not counted
                 ' again. VB And and Or evaluate every operand, so all lookups run even after one
@@ -46,12 +46,12 @@ Partial Public Class Form1
                    Me.Controls.Find("rtbCard" & countBingo & "O1", True)(0).BackColor = Color.DodgerBlue) Then
                     ' A row counts only when each cell is Red or DodgerBlue and at least one is
                     ' Red. Any other color in a single cell rules the row out.
-                    flag += 1
+                    rowCount += 1
 
                     For Each s As String In bingoArr
                         ' The row's cells are collected now but recolored only if the card ends
                         ' with exactly two counted rows.
-                        flagCount.Add(Me.Controls.Find("rtbCard" & countBingo & s & "1", True)(0))
+                        rowCells.Add(Me.Controls.Find("rtbCard" & countBingo & s & "1", True)(0))
                     Next
 
                 End If
@@ -75,10 +75,10 @@ Partial Public Class Form1
                    (Me.Controls.Find("rtbCard" & countBingo & "O2", True)(0).BackColor = Color.Red Or
                    Me.Controls.Find("rtbCard" & countBingo & "O2", True)(0).BackColor = Color.DodgerBlue) Then
                     ' Same rule as row 1. The five row checks differ only in the row digit.
-                    flag += 1
+                    rowCount += 1
 
                     For Each s As String In bingoArr
-                        flagCount.Add(Me.Controls.Find("rtbCard" & countBingo & s & "2", True)(0))
+                        rowCells.Add(Me.Controls.Find("rtbCard" & countBingo & s & "2", True)(0))
                     Next
 
                 End If
@@ -101,10 +101,10 @@ Partial Public Class Form1
                    Me.Controls.Find("rtbCard" & countBingo & "G3", True)(0).BackColor = Color.DodgerBlue) And
                    (Me.Controls.Find("rtbCard" & countBingo & "O3", True)(0).BackColor = Color.Red Or
                    Me.Controls.Find("rtbCard" & countBingo & "O3", True)(0).BackColor = Color.DodgerBlue) Then
-                    flag += 1
+                    rowCount += 1
 
                     For Each s As String In bingoArr
-                        flagCount.Add(Me.Controls.Find("rtbCard" & countBingo & s & "3", True)(0))
+                        rowCells.Add(Me.Controls.Find("rtbCard" & countBingo & s & "3", True)(0))
                     Next
 
                 End If
@@ -128,10 +128,10 @@ Partial Public Class Form1
                    Me.Controls.Find("rtbCard" & countBingo & "G4", True)(0).BackColor = Color.DodgerBlue) And
                    (Me.Controls.Find("rtbCard" & countBingo & "O4", True)(0).BackColor = Color.Red Or
                    Me.Controls.Find("rtbCard" & countBingo & "O4", True)(0).BackColor = Color.DodgerBlue) Then
-                    flag += 1
+                    rowCount += 1
 
                     For Each s As String In bingoArr
-                        flagCount.Add(Me.Controls.Find("rtbCard" & countBingo & s & "4", True)(0))
+                        rowCells.Add(Me.Controls.Find("rtbCard" & countBingo & s & "4", True)(0))
                     Next
 
                 End If
@@ -154,23 +154,23 @@ Partial Public Class Form1
                    Me.Controls.Find("rtbCard" & countBingo & "G5", True)(0).BackColor = Color.DodgerBlue) And
                    (Me.Controls.Find("rtbCard" & countBingo & "O5", True)(0).BackColor = Color.Red Or
                    Me.Controls.Find("rtbCard" & countBingo & "O5", True)(0).BackColor = Color.DodgerBlue) Then
-                    flag += 1
+                    rowCount += 1
 
                     For Each s As String In bingoArr
-                        flagCount.Add(Me.Controls.Find("rtbCard" & countBingo & s & "5", True)(0))
+                        rowCells.Add(Me.Controls.Find("rtbCard" & countBingo & s & "5", True)(0))
                     Next
 
                 End If
 
                 ' Exactly two counted rows are required. One row, or three or more, recolors
-                ' nothing and leaves flagBingo unchanged. For example, if rows 2 and 4 count, flag
+                ' nothing and leaves flagBingo unchanged. For example, if rows 2 and 4 count, rowCount
                 ' is 2 and their ten cells turn DodgerBlue, so a later pass sees both rows as
                 ' already won.
-                If flag = 2 Then
+                If rowCount = 2 Then
 
                     ' Each collected control is converted to RichTextBox here, so the cells must
                     ' be RichTextBox controls.
-                    For Each rtb In flagCount
+                    For Each rtb In rowCells
                         rtb.BackColor = Color.DodgerBlue
 
                         ' The N3 cell also gets DodgerBlue text, which matches its new background.
