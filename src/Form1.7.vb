@@ -913,15 +913,15 @@ Partial Public Class Form1
         ctlBox.SelectAll()
 
         'Remove and join events
-        RemoveHandler ctlBox.TextChanged, AddressOf TextChanged
+        RemoveHandler ctlBox.TextChanged, AddressOf SquareTextChanged
         ' Removing first keeps each box at one subscription per event. Removing a handler that is
         ' not attached does nothing, so the first double-click is fine. Without the removal, a box
         ' double-clicked three times would run TextChanged and Leave three times for every change.
-        RemoveHandler ctlBox.Leave, AddressOf Leave
+        RemoveHandler ctlBox.Leave, AddressOf SquareLeave
         ' The edit handlers are attached only here, so a box that was never double-clicked gets no
         ' length checks and no restore.
-        AddHandler ctlBox.TextChanged, AddressOf TextChanged
-        AddHandler ctlBox.Leave, AddressOf Leave
+        AddHandler ctlBox.TextChanged, AddressOf SquareTextChanged
+        AddHandler ctlBox.Leave, AddressOf SquareLeave
     End Sub
 
     ''' <summary>
@@ -929,7 +929,7 @@ Partial Public Class Form1
     ''' count as a finished entry because every drawn value is shown two wide, and B values below 10
     ''' are padded. Any other length does nothing here.
     ''' </summary>
-    Private Sub TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub SquareTextChanged(sender As System.Object, e As System.EventArgs)
         Dim ctlBox As System.Windows.Forms.RichTextBox = CType(sender, System.Windows.Forms.RichTextBox)
         'if length of textbox is 2 then it is completed so call the function
         If ctlBox.Text.Length = 2 Then
@@ -973,7 +973,7 @@ Partial Public Class Form1
     ''' typed, so only a single character is rejected here. An emptied box (length 0) or a longer
     ''' entry passes through unchanged.
     ''' </summary>
-    Private Sub Leave(sender As System.Object, e As System.EventArgs)
+    Private Sub SquareLeave(sender As System.Object, e As System.EventArgs)
         Dim ctlBox As System.Windows.Forms.RichTextBox = CType(sender, System.Windows.Forms.RichTextBox)
         'if length of textbox is 1 then it is not a valid entry so reset the textbox then focus on the label
         If ctlBox.Text.Length = 1 Then
