@@ -35,7 +35,7 @@ Partial Public Class Form1
             'Column B
             If cControl.Name.Contains("rtbCard4B") Then
                 'Retrieves the Card Value 
-                strResult = CType(cControl.Text, String)
+                strResult = cControl.Text
 
                 'We convert value to a integer so that it can be assigned to the card. 
                 iCardNum = CellTextToNumber(strResult)
@@ -107,7 +107,7 @@ Partial Public Class Form1
             'Column I
             If cControl.Name.Contains("rtbCard4I") Then
                 'Retrieves the Card Value 
-                strResult = CType(cControl.Text, String)
+                strResult = cControl.Text
 
                 'We convert value to a integer so that it can be assigned to the card. 
                 iCardNum = CellTextToNumber(strResult)
@@ -160,7 +160,7 @@ Partial Public Class Form1
             'Column N
             If cControl.Name.Contains("rtbCard4N") Then
                 'Retrieves the Card Value 
-                strResult = CType(cControl.Text, String)
+                strResult = cControl.Text
                 'We convert value to a integer so that it can be assigned to the card. 
                 iCardNum = CellTextToNumber(strResult)
                 ' Column N is k=3, so it accepts 31 to 45 inclusive. Every box matched to this
@@ -213,7 +213,7 @@ Partial Public Class Form1
             'Column G
             If cControl.Name.Contains("rtbCard4G") Then
                 'Retrieves the Card Value 
-                strResult = CType(cControl.Text, String)
+                strResult = cControl.Text
                 'We convert value to a integer so that it can be assigned to the card. 
                 iCardNum = CellTextToNumber(strResult)
                 ' Column G is k=4, so it accepts 46 to 60 inclusive.
@@ -263,7 +263,7 @@ Partial Public Class Form1
             'Column O
             If cControl.Name.Contains("rtbCard4O") Then
                 'Retrieves the Card Value 
-                strResult = CType(cControl.Text, String)
+                strResult = cControl.Text
                 'We convert value to a integer so that it can be assigned to the card. 
                 iCardNum = CellTextToNumber(strResult)
                 ' Column O is k=5, so it accepts 61 to 75 inclusive, the top of the 75-number
@@ -334,7 +334,7 @@ Partial Public Class Form1
             'Column B
             If cControl.Name.Contains("rtbCard5B") Then
                 'Retrieves the Card Value 
-                strResult = CType(cControl.Text, String)
+                strResult = cControl.Text
 
                 'We convert value to a integer so that it can be assigned to the card. 
                 iCardNum = CellTextToNumber(strResult)
@@ -388,7 +388,7 @@ Partial Public Class Form1
             'Column I
             If cControl.Name.Contains("rtbCard5I") Then
                 'Retrieves the Card Value 
-                strResult = CType(cControl.Text, String)
+                strResult = cControl.Text
 
                 'We convert value to a integer so that it can be assigned to the card. 
                 iCardNum = CellTextToNumber(strResult)
@@ -439,7 +439,7 @@ Partial Public Class Form1
             'Column N
             If cControl.Name.Contains("rtbCard5N") Then
                 'Retrieves the Card Value 
-                strResult = CType(cControl.Text, String)
+                strResult = cControl.Text
                 'We convert value to a integer so that it can be assigned to the card. 
                 iCardNum = CellTextToNumber(strResult)
                 ' N range is 31 to 45.
@@ -489,7 +489,7 @@ Partial Public Class Form1
             'Column G
             If cControl.Name.Contains("rtbCard5G") Then
                 'Retrieves the Card Value 
-                strResult = CType(cControl.Text, String)
+                strResult = cControl.Text
                 'We convert value to a integer so that it can be assigned to the card. 
                 iCardNum = CellTextToNumber(strResult)
                 ' G range is 46 to 60.
@@ -538,7 +538,7 @@ Partial Public Class Form1
             'Column O
             If cControl.Name.Contains("rtbCard5O") Then
                 'Retrieves the Card Value 
-                strResult = CType(cControl.Text, String)
+                strResult = cControl.Text
                 'We convert value to a integer so that it can be assigned to the card. 
                 iCardNum = CellTextToNumber(strResult)
                 ' O range is 61 to 75.
@@ -606,7 +606,7 @@ Partial Public Class Form1
             'Column B
             If cControl.Name.Contains("rtbCard6B") Then
                 'Retrieves the Card Value 
-                strResult = CType(cControl.Text, String)
+                strResult = cControl.Text
 
                 'We convert value to a integer so that it can be assigned to the card. 
                 iCardNum = CellTextToNumber(strResult)
@@ -660,7 +660,7 @@ Partial Public Class Form1
             'Column I
             If cControl.Name.Contains("rtbCard6I") Then
                 'Retrieves the Card Value 
-                strResult = CType(cControl.Text, String)
+                strResult = cControl.Text
 
                 'We convert value to a integer so that it can be assigned to the card. 
                 iCardNum = CellTextToNumber(strResult)
@@ -711,7 +711,7 @@ Partial Public Class Form1
             'Column N
             If cControl.Name.Contains("rtbCard6N") Then
                 'Retrieves the Card Value 
-                strResult = CType(cControl.Text, String)
+                strResult = cControl.Text
                 'We convert value to a integer so that it can be assigned to the card. 
                 iCardNum = CellTextToNumber(strResult)
                 ' N range is 31 to 45.
@@ -761,7 +761,7 @@ Partial Public Class Form1
             'Column G
             If cControl.Name.Contains("rtbCard6G") Then
                 'Retrieves the Card Value 
-                strResult = CType(cControl.Text, String)
+                strResult = cControl.Text
                 'We convert value to a integer so that it can be assigned to the card. 
                 iCardNum = CellTextToNumber(strResult)
                 ' G range is 46 to 60.
@@ -810,7 +810,7 @@ Partial Public Class Form1
             'Column O
             If cControl.Name.Contains("rtbCard6O") Then
                 'Retrieves the Card Value 
-                strResult = CType(cControl.Text, String)
+                strResult = cControl.Text
                 'We convert value to a integer so that it can be assigned to the card. 
                 iCardNum = CellTextToNumber(strResult)
                 ' O range is 61 to 75.

@@ -440,7 +440,7 @@ Partial Public Class Form1
         Dim PrevName As String
 
         For Each wndw As Process In Process.GetProcesses
-            PrevName = wndw.MainWindowTitle.ToString
+            PrevName = wndw.MainWindowTitle
             ' A title equal to the prefix alone is skipped; it must be strictly longer.
             If PrevName.Length > AppName.Length Then
                 If Mid(PrevName, 1, AppName.Length) = AppName Then
@@ -459,7 +459,7 @@ Partial Public Class Form1
             While hwnd > 0
                 ' The prefix "VZones " is 7 characters long, and UndoRenameVzones strips it with
                 ' Mid(..., 8).
-                If SetWindowText(hwnd, "VZones " & PrevName.ToString) = 0 Then Exit While
+                If SetWindowText(hwnd, "VZones " & PrevName) = 0 Then Exit While
                 NamesChanged.Items.Add(hwnd)
                 hwnd = FindWindow(vbNullString, PrevName)
             End While
