@@ -933,7 +933,7 @@ Partial Public Class Form1
         Dim ctlBox As System.Windows.Forms.RichTextBox = CType(sender, System.Windows.Forms.RichTextBox)
         'if length of textbox is 2 then it is completed so call the function
         If ctlBox.Text.Length = 2 Then
-            If ctlBox.Name.Contains("rtbCard1") AndAlso Not ctlBox.Name.Contains("rtbCard10") Then
+            If ctlBox.Name.Contains("rtbCard1") And Not ctlBox.Name.Contains("rtbCard10") Then
                 PopulateNumberOnCard1(ctlBox)
             End If
 
