@@ -46,7 +46,7 @@ Partial Public Class Form1
                 ElseIf (Controls.Find("rtbCard" & n & "I1", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "I1", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "I2", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "I2", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "I3", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "I3", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "I4", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "I4", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "I5", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "I5", True)(0).BackColor = Color.DodgerBlue) Then
                     ' count stays within 0 to 2 across the five column checks. The final test
                     ' looks for exactly 2.
-                    If count <= 2 Then
+                    If count >= 1 Then
                         count = 2
                     Else
                         count = 1
@@ -61,7 +61,7 @@ Partial Public Class Form1
                 If Controls.Find("rtbCard" & n & "N1", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "N2", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "N3", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "N4", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "N5", True)(0).BackColor = Color.DodgerBlue Then
                     'one row
                 ElseIf (Controls.Find("rtbCard" & n & "N1", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "N1", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "N2", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "N2", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "N3", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "N3", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "N4", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "N4", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "N5", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "N5", True)(0).BackColor = Color.DodgerBlue) Then
-                    If count <= 2 Then
+                    If count >= 1 Then
                         count = 2
                     Else
                         count = 1
@@ -76,7 +76,7 @@ Partial Public Class Form1
                 If Controls.Find("rtbCard" & n & "G1", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "G2", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "G3", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "G4", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "G5", True)(0).BackColor = Color.DodgerBlue Then
                     'one row
                 ElseIf (Controls.Find("rtbCard" & n & "G1", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "G1", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "G2", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "G2", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "G3", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "G3", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "G4", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "G4", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "G5", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "G5", True)(0).BackColor = Color.DodgerBlue) Then
-                    If count <= 2 Then
+                    If count >= 1 Then
                         count = 2
                     Else
                         count = 1
@@ -91,7 +91,7 @@ Partial Public Class Form1
                 If Controls.Find("rtbCard" & n & "O1", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "O2", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "O3", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "O4", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "O5", True)(0).BackColor = Color.DodgerBlue Then
                     'one row
                 ElseIf (Controls.Find("rtbCard" & n & "O1", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "O1", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "O2", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "O2", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "O3", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "O3", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "O4", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "O4", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "O5", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "O5", True)(0).BackColor = Color.DodgerBlue) Then
-                    If count <= 2 Then
+                    If count >= 1 Then
                         count = 2
                     Else
                         count = 1
@@ -111,9 +111,9 @@ Partial Public Class Form1
                 If Controls.Find("rtbCard" & n & "B1", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "I1", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "N1", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "G1", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "O1", True)(0).BackColor = Color.DodgerBlue Then
                     'one row
                 ElseIf (Controls.Find("rtbCard" & n & "B1", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "B1", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "I1", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "I1", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "N1", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "N1", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "G1", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "G1", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "O1", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "O1", True)(0).BackColor = Color.DodgerBlue) Then
-                    ' countDiag starts at 0 and this branch only ever assigns 2. A single
-                    ' qualifying row therefore already leaves countDiag at 2 for the final test.
-                    If countDiag <= 2 Then
+                    ' The first qualifying row sets countDiag to 1 and a second raises it to 2, as
+                    ' with the columns.
+                    If countDiag >= 1 Then
                         countDiag = 2
                     Else
                         countDiag = 1
@@ -132,7 +132,7 @@ Partial Public Class Form1
                 If Controls.Find("rtbCard" & n & "B2", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "I2", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "N2", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "G2", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "O2", True)(0).BackColor = Color.DodgerBlue Then
                     'one row
                 ElseIf (Controls.Find("rtbCard" & n & "B2", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "B2", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "I2", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "I2", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "N2", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "N2", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "G2", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "G2", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "O2", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "O2", True)(0).BackColor = Color.DodgerBlue) Then
-                    If countDiag <= 2 Then
+                    If countDiag >= 1 Then
                         countDiag = 2
                     Else
                         countDiag = 1
@@ -147,7 +147,7 @@ Partial Public Class Form1
                 If Controls.Find("rtbCard" & n & "B3", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "I3", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "N3", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "G3", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "O3", True)(0).BackColor = Color.DodgerBlue Then
                     'one row
                 ElseIf (Controls.Find("rtbCard" & n & "B3", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "B3", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "I3", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "I3", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "N3", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "N3", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "G3", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "G3", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "O3", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "O3", True)(0).BackColor = Color.DodgerBlue) Then
-                    If countDiag <= 2 Then
+                    If countDiag >= 1 Then
                         countDiag = 2
                     Else
                         countDiag = 1
@@ -162,7 +162,7 @@ Partial Public Class Form1
                 If Controls.Find("rtbCard" & n & "B4", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "I4", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "N4", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "G4", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "O4", True)(0).BackColor = Color.DodgerBlue Then
                     'one row
                 ElseIf (Controls.Find("rtbCard" & n & "B4", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "B4", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "I4", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "I4", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "N4", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "N4", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "G4", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "G4", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "O4", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "O4", True)(0).BackColor = Color.DodgerBlue) Then
-                    If countDiag <= 2 Then
+                    If countDiag >= 1 Then
                         countDiag = 2
                     Else
                         countDiag = 1
@@ -177,7 +177,7 @@ Partial Public Class Form1
                 If Controls.Find("rtbCard" & n & "B5", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "I5", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "N5", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "G5", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & n & "O5", True)(0).BackColor = Color.DodgerBlue Then
                     'one row
                 ElseIf (Controls.Find("rtbCard" & n & "B5", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "B5", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "I5", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "I5", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "N5", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "N5", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "G5", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "G5", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" & n & "O5", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" & n & "O5", True)(0).BackColor = Color.DodgerBlue) Then
-                    If countDiag <= 2 Then
+                    If countDiag >= 1 Then
                         countDiag = 2
                     Else
                         countDiag = 1

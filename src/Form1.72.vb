@@ -47,7 +47,7 @@ Partial Public Class Form1
                 If Controls.Find("rtbCard" + CStr(regcount) + "I1", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "I2", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "I3", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "I4", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "I5", True)(0).BackColor = Color.DodgerBlue Then
                     ' do nothing
                 ElseIf (Controls.Find("rtbCard" + CStr(regcount) + "I1", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "I1", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "I2", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "I2", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "I3", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "I3", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "I4", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "I4", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "I5", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "I5", True)(0).BackColor = Color.DodgerBlue) Then
-                    If bsidecheck <= 2 Then
+                    If bsidecheck >= 1 Then
                         bsidecheck = 2
                     Else
                         bsidecheck = 1
@@ -64,7 +64,7 @@ Partial Public Class Form1
                 If Controls.Find("rtbCard" + CStr(regcount) + "N1", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "N2", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "N3", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "N4", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "N5", True)(0).BackColor = Color.DodgerBlue Then
                     ' do nothing
                 ElseIf (Controls.Find("rtbCard" + CStr(regcount) + "N1", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "N1", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "N2", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "N2", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "N3", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "N3", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "N4", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "N4", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "N5", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "N5", True)(0).BackColor = Color.DodgerBlue) Then
-                    If bsidecheck <= 2 Then
+                    If bsidecheck >= 1 Then
                         bsidecheck = 2
                     Else
                         bsidecheck = 1
@@ -81,7 +81,7 @@ Partial Public Class Form1
                 If Controls.Find("rtbCard" + CStr(regcount) + "G1", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "G2", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "G3", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "G4", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "G5", True)(0).BackColor = Color.DodgerBlue Then
                     ' do nothing
                 ElseIf (Controls.Find("rtbCard" + CStr(regcount) + "G1", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "G1", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "G2", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "G2", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "G3", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "G3", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "G4", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "G4", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "G5", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "G5", True)(0).BackColor = Color.DodgerBlue) Then
-                    If bsidecheck <= 2 Then
+                    If bsidecheck >= 1 Then
                         bsidecheck = 2
                     Else
                         bsidecheck = 1
@@ -98,7 +98,7 @@ Partial Public Class Form1
                 If Controls.Find("rtbCard" + CStr(regcount) + "O1", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "O2", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "O3", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "O4", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "O5", True)(0).BackColor = Color.DodgerBlue Then
                     ' do nothing
                 ElseIf (Controls.Find("rtbCard" + CStr(regcount) + "O1", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "O1", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "O2", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "O2", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "O3", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "O3", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "O4", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "O4", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "O5", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "O5", True)(0).BackColor = Color.DodgerBlue) Then
-                    If bsidecheck <= 2 Then
+                    If bsidecheck >= 1 Then
                         bsidecheck = 2
                     Else
                         bsidecheck = 1
@@ -122,7 +122,7 @@ Partial Public Class Form1
                 If Controls.Find("rtbCard" + CStr(regcount) + "B1", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "I1", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "N1", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "G1", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "O1", True)(0).BackColor = Color.DodgerBlue Then
                     ' do nothing
                 ElseIf (Controls.Find("rtbCard" + CStr(regcount) + "B1", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "B1", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "I1", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "I1", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "N1", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "N1", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "G1", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "G1", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "O1", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "O1", True)(0).BackColor = Color.DodgerBlue) Then
-                    If bhorcheck <= 2 Then
+                    If bhorcheck >= 1 Then
                         bhorcheck = 2
                     Else
                         bhorcheck = 1
@@ -138,7 +138,7 @@ Partial Public Class Form1
                 If Controls.Find("rtbCard" + CStr(regcount) + "B2", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "I2", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "N2", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "G2", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "O2", True)(0).BackColor = Color.DodgerBlue Then
                     ' do nothing
                 ElseIf (Controls.Find("rtbCard" + CStr(regcount) + "B2", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "B2", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "I2", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "I2", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "N2", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "N2", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "G2", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "G2", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "O2", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "O2", True)(0).BackColor = Color.DodgerBlue) Then
-                    If bhorcheck <= 2 Then
+                    If bhorcheck >= 1 Then
                         bhorcheck = 2
                     Else
                         bhorcheck = 1
@@ -153,7 +153,7 @@ Partial Public Class Form1
                 If Controls.Find("rtbCard" + CStr(regcount) + "B3", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "I3", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "N3", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "G3", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "O3", True)(0).BackColor = Color.DodgerBlue Then
                     ' do nothing
                 ElseIf (Controls.Find("rtbCard" + CStr(regcount) + "B3", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "B3", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "I3", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "I3", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "N3", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "N3", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "G3", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "G3", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "O3", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "O3", True)(0).BackColor = Color.DodgerBlue) Then
-                    If bhorcheck <= 2 Then
+                    If bhorcheck >= 1 Then
                         bhorcheck = 2
                     Else
                         bhorcheck = 1
@@ -168,7 +168,7 @@ Partial Public Class Form1
                 If Controls.Find("rtbCard" + CStr(regcount) + "B4", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "I4", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "N4", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "G4", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "O4", True)(0).BackColor = Color.DodgerBlue Then
                     ' do nothing
                 ElseIf (Controls.Find("rtbCard" + CStr(regcount) + "B4", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "B4", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "I4", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "I4", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "N4", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "N4", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "G4", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "G4", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "O4", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "O4", True)(0).BackColor = Color.DodgerBlue) Then
-                    If bhorcheck <= 2 Then
+                    If bhorcheck >= 1 Then
                         bhorcheck = 2
                     Else
                         bhorcheck = 1
@@ -183,7 +183,7 @@ Partial Public Class Form1
                 If Controls.Find("rtbCard" + CStr(regcount) + "B5", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "I5", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "N5", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "G5", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" + CStr(regcount) + "O5", True)(0).BackColor = Color.DodgerBlue Then
                     ' do nothing
                 ElseIf (Controls.Find("rtbCard" + CStr(regcount) + "B5", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "B5", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "I5", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "I5", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "N5", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "N5", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "G5", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "G5", True)(0).BackColor = Color.DodgerBlue) And (Controls.Find("rtbCard" + CStr(regcount) + "O5", True)(0).BackColor = Color.Red Or Controls.Find("rtbCard" + CStr(regcount) + "O5", True)(0).BackColor = Color.DodgerBlue) Then
-                    If bhorcheck <= 2 Then
+                    If bhorcheck >= 1 Then
                         bhorcheck = 2
                     Else
                         bhorcheck = 1
