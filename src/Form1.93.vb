@@ -27,9 +27,10 @@ Partial Public Class Form1
             Dim index As Integer = line.IndexOf("*** The Bingo Game is")
 
             If index <> -1 Then
-                ' The line needs a colon, and the text after the first colon needs an apostrophe,
-                ' or tokens(1) throws IndexOutOfRangeException.
+                ' A line without a colon, or without an apostrophe after the first colon, names no
+                ' game and is passed over, as when a player types the phrase.
                 Dim tokens() As String = line.Split(":")
+                If tokens.Length < 2 Then Continue For
                 Dim str1 As String = tokens(0)
                 Dim str2 As String = tokens(1)
 
@@ -37,6 +38,7 @@ Partial Public Class Form1
                 ' between the first and second colons. Example: " 'Double Bingo' now" splits into
                 ' " ", "Double Bingo" and " now", giving "Double Bingo".
                 tokens = Split(str2, Chr(39))
+                If tokens.Length < 2 Then Continue For
                 ' Names longer than 20 characters are cut to their first 20.
                 Dim bingoGameOn As String = Strings.Left(tokens(1), 20)
                 Dim boolBingoGame As Boolean = True
@@ -99,10 +101,12 @@ Partial Public Class Form1
 
             If index <> -1 Then
                 Dim tokens() As String = line.Split(":")
+                If tokens.Length < 2 Then Continue For
                 Dim str1 As String = tokens(0)
                 Dim str2 As String = tokens(1)
 
                 tokens = Split(str2, Chr(39))
+                If tokens.Length < 2 Then Continue For
                 Dim bingoGameOn As String = Strings.Left(tokens(1), 20)
                 Dim boolBingoGame As Boolean = True
                 If boolBingoGame = False Then

@@ -40,7 +40,8 @@ Public Class JobTests
     Sub ClickingAListTakesTheNewestAnnouncement()
         Dim form = Open("Hostess: *** Starting New Game ***", "Hostess: *** The Bingo Game is '1 Spot' ***",
                         "Hostess: *** The JackPot Game is 'Quads' ***", "Hostess: *** The Bingo Game is 'X Game' ***",
-                        "Hostess: *** The JackPot Game is 'BlackOut' ***", "Hostess: B - 7")
+                        "Hostess: *** The JackPot Game is 'BlackOut' ***", "Hostess: B - 7",
+                        "Player: *** The Bingo Game is ***", "*** The JackPot Game is")
         Try
             Raise(form.ComboBoxBingoGame, "DropDown", EventArgs.Empty)
             Raise(form.ComboBoxJackpotGame, "DropDown", EventArgs.Empty)
