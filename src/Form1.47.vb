@@ -61,9 +61,9 @@ yeahyah:
         For c = 1 To 10
             If Controls.Find("lblRegisterCard" & c, True)(0).Text = "Card Registered" Then
 
-                ' A card whose squares were all turned blue by CGame is skipped here as well. If
-                ' both methods run on the same state, only the first one to see the filled squares
-                ' records that card.
+                ' A card whose squares were all turned blue by CGame on an earlier call is skipped
+                ' here as well. ChangeColor shows this check the square it just marked as red, so a
+                ' card that one click completes for both games is recorded by both.
                 If Controls.Find("rtbCard" & c & "B1", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & c & "B2", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & c & "B3", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & c & "B4", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & c & "B5", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & c & "I1", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & c & "I5", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & c & "N1", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & c & "N5", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & c & "G1", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & c & "G5", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & c & "O1", True)(0).BackColor = Color.DodgerBlue And Controls.Find("rtbCard" & c & "O5", True)(0).BackColor = Color.DodgerBlue Then
                     GoTo yeahyah
 
