@@ -98,15 +98,18 @@ Public Class SlipTests
         End Try
     End Sub
 
-    <Fact>
-    Sub ACornerThatWinsTheBingoAlsoWinsTheJackpot()
+    <Theory>
+    <InlineData("1 Corner", "2 Corners", "B1 O5")>
+    <InlineData("Hourglass", "Hourglass", "B1 B5 I1 I2 I4 I5 N1 N5 G1 G2 G4 G5 O1 O5")>
+    Sub ASquareThatWinsTheBingoAlsoWinsTheJackpot(bingo As String, jackpot As String, squares As String)
         Dim form = Open("Hostess: *** Starting New Game ***")
         Try
             LeftClick(form.lblRegisterCard1)
-            form.ComboBoxBingoGame.Text = "1 Corner"
-            form.ComboBoxJackpotGame.Text = "2 Corners"
-            Raise(form.rtbCard1B1, "Click", EventArgs.Empty)
-            Raise(form.rtbCard1O5, "Click", EventArgs.Empty)
+            form.ComboBoxBingoGame.Text = bingo
+            form.ComboBoxJackpotGame.Text = jackpot
+            For Each square In squares.Split(" "c)
+                Raise(Box(form, "rtbCard1" & square), "Click", EventArgs.Empty)
+            Next
             Assert.True(Field(form, "flagJackpot"))
         Finally
             form.Dispose()
@@ -127,6 +130,29 @@ Public Class SlipTests
                 Raise(Box(form, "rtbCard1" & square), "Click", EventArgs.Empty)
             Next
             Assert.Equal(Color.DodgerBlue, form.rtbCard1G3.BackColor)
+        Finally
+            form.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' One column (I) with two rows, or one row (row 1) with two columns, and both diagonals.
+    ''' </summary>
+    <Theory>
+    <InlineData(False, "I1 I2 I3 I4 I5 B2 N2 G2 O2 B4 N4 G4 O4 B1 O5 B5 O1")>
+    <InlineData(True, "I1 I2 I3 I4 I5 B2 N2 G2 O2 B4 N4 G4 O4 B1 O5 B5 O1")>
+    <InlineData(False, "B1 I1 N1 G1 O1 B2 B3 B4 B5 G2 G3 G4 G5 I2 O5 I4")>
+    <InlineData(True, "B1 I1 N1 G1 O1 B2 B3 B4 B5 G2 G3 G4 G5 I2 O5 I4")>
+    Sub TwoOfEachIsNotWonWithOneColumnOrOneRow(jackpot As Boolean, squares As String)
+        Dim form = Open("Hostess: *** Starting New Game ***")
+        Try
+            LeftClick(form.lblRegisterCard1)
+            form.ComboBoxBingoGame.Text = If(jackpot, "BlackOut", "Two Of Each")
+            form.ComboBoxJackpotGame.Text = If(jackpot, "Two Of Each", "(None)")
+            For Each square In squares.Split(" "c)
+                Raise(Box(form, "rtbCard1" & square), "Click", EventArgs.Empty)
+            Next
+            Assert.False(Field(form, If(jackpot, "flagJackpot", "flagBingo")))
         Finally
             form.Dispose()
         End Try
